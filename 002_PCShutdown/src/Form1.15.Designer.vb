@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SimpleButton19 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton20 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit21 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents Label40 As System.Windows.Forms.Label
+    Friend WithEvents SimpleButton21 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents OpenFileDialog1 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SimpleButton22 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl13 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl12 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents XtraTabPage6 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SimpleButton23 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Timer3 As System.Windows.Forms.Timer
+    Friend WithEvents Timer5 As System.Windows.Forms.Timer
+    Friend WithEvents PictureEdit7 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents Label43 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit22 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Timer6 As System.Windows.Forms.Timer
+    Friend WithEvents ComboBoxEdit10 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit9 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit8 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit7 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit6 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit5 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit4 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit3 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit11 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label44 As System.Windows.Forms.Label
+    Friend WithEvents CheckUpdatesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SimpleButton24 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl14 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl15 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label45 As System.Windows.Forms.Label
+    Friend WithEvents Label46 As System.Windows.Forms.Label
+    Friend WithEvents HyperLinkEdit1 As DevExpress.XtraEditors.HyperLinkEdit
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents Label47 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl16 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents Label51 As System.Windows.Forms.Label
+    Friend WithEvents Label50 As System.Windows.Forms.Label
+End Class

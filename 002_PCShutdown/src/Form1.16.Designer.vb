@@ -1,0 +1,52 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SimpleButton26 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton25 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label49 As System.Windows.Forms.Label
+    Friend WithEvents TextEdit4 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CheckEdit23 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Timer7 As System.Windows.Forms.Timer
+    Friend WithEvents PanelControl17 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents WebBrowser2 As System.Windows.Forms.WebBrowser
+    Friend WithEvents Timer8 As System.Windows.Forms.Timer
+    Friend WithEvents SimpleButton27 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit24 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Timer4 As System.Windows.Forms.Timer
+    Friend WithEvents Label53 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit25 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit27 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton29 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton28 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckedListBoxControl2 As DevExpress.XtraEditors.CheckedListBoxControl
+    Friend WithEvents CheckEdit26 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ProgressBarControl1 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents ProgressBarControl2 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents Label54 As System.Windows.Forms.Label
+    Friend WithEvents HScrollBar1 As DevExpress.XtraEditors.HScrollBar
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents HScrollBar2 As DevExpress.XtraEditors.HScrollBar
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents SpinEdit6 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl19 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl18 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl20 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents PanelControl21 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents ListBoxControl2 As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents SpinEdit7 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents TextEdit5 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleButton30 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl22 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents SimpleButton31 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit28 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents OpenFileDialog2 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents TextEdit6 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleButton32 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton33 As DevExpress.XtraEditors.SimpleButton
+End Class

@@ -1,0 +1,55 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ProgressBarControl7 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents Label72 As System.Windows.Forms.Label
+    Friend WithEvents Label82 As System.Windows.Forms.Label
+    Friend WithEvents Label83 As System.Windows.Forms.Label
+    Friend WithEvents Label84 As System.Windows.Forms.Label
+    Friend WithEvents SpinEdit8 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents Label85 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl31 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label81 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxEdit12 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label86 As System.Windows.Forms.Label
+    Friend WithEvents Label87 As System.Windows.Forms.Label
+    Friend WithEvents Label88 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl32 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents SimpleButton41 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label89 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit32 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit37 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit35 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit34 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit33 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit41 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit40 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit38 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ComboBoxEdit13 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit14 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents ComboBoxEdit15 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents Label90 As System.Windows.Forms.Label
+    Friend WithEvents Label91 As System.Windows.Forms.Label
+    Friend WithEvents TextEdit11 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleButton42 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl33 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents HScrollBar3 As DevExpress.XtraEditors.HScrollBar
+    Friend WithEvents ProgressBarControl8 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents Label92 As System.Windows.Forms.Label
+    Friend WithEvents Label93 As System.Windows.Forms.Label
+    Friend WithEvents OpenFileDialog3 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents CheckEdit36 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label94 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit39 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ShutdownSchedulerClockToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents CheckEdit42 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit43 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Timer9 As System.Windows.Forms.Timer
+    Friend WithEvents XtraTabPage7 As DevExpress.XtraTab.XtraTabPage
+    Friend WithEvents PictureEdit9 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents ListBoxControl4 As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents PanelControl34 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CheckEdit46 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton43 As DevExpress.XtraEditors.SimpleButton
+End Class

@@ -1,0 +1,50 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ListBoxControl3 As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents Label95 As System.Windows.Forms.Label
+    Friend WithEvents TextEdit12 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label96 As System.Windows.Forms.Label
+    Friend WithEvents TextEdit13 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleButton44 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents FileSystemWatcher1 As System.IO.FileSystemWatcher
+    Friend WithEvents SimpleButton45 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents TextEdit14 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents Label97 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl35 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CheckEdit45 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton48 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label99 As System.Windows.Forms.Label
+    Friend WithEvents Label100 As System.Windows.Forms.Label
+    Friend WithEvents TextEdit17 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents CheckEdit44 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton46 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents MemoEdit2 As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents TextEdit15 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents TimeEdit9 As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents DateEdit1 As DevExpress.XtraEditors.DateEdit
+    Friend WithEvents CheckEdit47 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl36 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents MemoEdit3 As DevExpress.XtraEditors.MemoEdit
+    Friend WithEvents SimpleButton47 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label98 As System.Windows.Forms.Label
+    Friend WithEvents Label101 As System.Windows.Forms.Label
+    Friend WithEvents TextEdit16 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleButton49 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit48 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label102 As System.Windows.Forms.Label
+    Friend WithEvents TimeEdit10 As DevExpress.XtraEditors.TimeEdit
+    Friend WithEvents CheckEdit50 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit49 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label104 As System.Windows.Forms.Label
+    Friend WithEvents Label103 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl37 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label105 As System.Windows.Forms.Label
+    Friend WithEvents Label106 As System.Windows.Forms.Label
+    Friend WithEvents FolderBrowserDialog1 As System.Windows.Forms.FolderBrowserDialog
+    Friend WithEvents SimpleButton50 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label107 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxEdit16 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents SimpleButton51 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label108 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,55 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents SharedNotesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator7 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents SimpleButton52 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit51 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label109 As System.Windows.Forms.Label
+    Friend WithEvents SimpleButton53 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents NewNoteToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Label110 As System.Windows.Forms.Label
+    Friend WithEvents Label114 As System.Windows.Forms.Label
+    Friend WithEvents Label113 As System.Windows.Forms.Label
+    Friend WithEvents Label111 As System.Windows.Forms.Label
+    Friend WithEvents Label112 As System.Windows.Forms.Label
+    Friend WithEvents SimpleButton54 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label115 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit52 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit53 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit54 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit55 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PictureEdit10 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents ImageCollection2 As DevExpress.Utils.ImageCollection
+    Friend WithEvents CheckEdit56 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit57 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton55 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SaveFileDialog1 As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents SimpleButton57 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton56 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton58 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label116 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit58 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents HibernateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents StandbyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CheckEdit59 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ComboBoxEdit17 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents PictureEdit11 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents CheckEdit60 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ImageCollection3 As DevExpress.Utils.ImageCollection
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents SimpleButton59 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit62 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit61 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton60 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit63 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label118 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl38 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label122 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl39 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents Label119 As System.Windows.Forms.Label
+    Friend WithEvents Label120 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit64 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton61 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+End Class

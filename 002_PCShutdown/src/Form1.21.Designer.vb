@@ -1,0 +1,54 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Label121 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContextMenuStrip3 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem6 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem7 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem8 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem9 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem10 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripMenuItem11 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SimpleButton62 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit65 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label123 As System.Windows.Forms.Label
+    Friend WithEvents SpinEdit9 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents CheckEdit66 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Timer10 As System.Windows.Forms.Timer
+    Friend WithEvents CheckEdit67 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit68 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents lbl_BETA_VERSION_1 As System.Windows.Forms.Label
+    Friend WithEvents lbl_BETA_VERSION_2 As System.Windows.Forms.Label
+    Friend WithEvents lbl_BETA_VERSION_3 As System.Windows.Forms.Label
+    Friend WithEvents lbl_BETA_VERSION_4 As System.Windows.Forms.Label
+    Friend WithEvents lbl_BETA_VERSION_5 As System.Windows.Forms.Label
+    Friend WithEvents lbl_BETA_VERSION_6 As System.Windows.Forms.Label
+    Friend WithEvents lbl_BETA_VERSION_7 As System.Windows.Forms.Label
+    Friend WithEvents ToolStripMenuItem12 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SimpleButton63 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton64 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PanelControl40 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents ProgressBarControl9 As DevExpress.XtraEditors.ProgressBarControl
+    Friend WithEvents Label117 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit69 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents SimpleButton65 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents CheckEdit70 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit71 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit72 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents ComboBoxEdit18 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents PictureEdit12 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents CheckEdit73 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents NotifyIcon2 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents Label124 As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxEdit19 As DevExpress.XtraEditors.ComboBoxEdit
+    Friend WithEvents SimpleButton66 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents OpenFileDialog4 As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents Label125 As System.Windows.Forms.Label
+    Friend WithEvents CheckEdit74 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents SimpleButton67 As DevExpress.XtraEditors.SimpleButton
+End Class

@@ -1,0 +1,49 @@
+Partial Class Form1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ListBoxControl5 As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents PanelControl52 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CheckEdit81 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit82 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit83 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents PanelControl53 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents SimpleButton76 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents uxDrive As DevExpress.XtraEditors.ListBoxControl
+    Friend WithEvents SimpleButton79 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton78 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton77 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents PictureEdit14 As DevExpress.XtraEditors.PictureEdit
+    Friend WithEvents TextEdit18 As DevExpress.XtraEditors.TextEdit
+    Friend WithEvents SimpleButton80 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton81 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton83 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents SimpleButton82 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents ToolStripMenuItem16 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator10 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents ContextMenuStrip4 As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents ToolStripMenuItem20 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem21 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem22 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents NotifyIcon3 As System.Windows.Forms.NotifyIcon
+    Friend WithEvents CheckEdit80 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label142 As System.Windows.Forms.Label
+    Friend WithEvents SpinEdit12 As DevExpress.XtraEditors.SpinEdit
+    Friend WithEvents Label143 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl54 As DevExpress.XtraEditors.PanelControl
+    Friend WithEvents CheckEdit86 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit88 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit87 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit85 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit84 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit89 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents CheckEdit91 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents TimerCD As System.Windows.Forms.Timer
+    Friend WithEvents CheckEdit90 As DevExpress.XtraEditors.CheckEdit
+    Friend WithEvents Label144 As System.Windows.Forms.Label
+    Friend WithEvents CheckedListBoxControl3 As DevExpress.XtraEditors.CheckedListBoxControl
+    Friend WithEvents lbl_BETA_VERSION_9 As System.Windows.Forms.Label
+    Friend WithEvents SimpleButton84 As DevExpress.XtraEditors.SimpleButton
+    Friend WithEvents Label146 As System.Windows.Forms.Label
+    Friend WithEvents Label145 As System.Windows.Forms.Label
+    Friend WithEvents PanelControl55 As DevExpress.XtraEditors.PanelControl
+End Class

@@ -1,0 +1,13 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Public Class Form1
+    Inherits System.Windows.Forms.Form
+
+    'Required by the Windows Form Designer
+
+#Region "Vars and Global Property"
+#End Region
+
+#Region "Vars for our specific graphs"
+#End Region
+
+End Class
