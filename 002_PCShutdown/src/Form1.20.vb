@@ -23,11 +23,8 @@ Imports System.Windows.Forms.Screen
 
 Imports System.Runtime.Serialization.Formatters.Binary
 Imports System.EventArgs
-Imports System.EventHandler
 Imports Microsoft.Win32.UserPreferenceChangingEventArgs
 Imports Microsoft.Win32.UserPreferenceChangedEventArgs
-Imports Microsoft.Win32.UserPreferenceChangedEventHandler
-Imports Microsoft.Win32.UserPreferenceChangingEventHandler
 
 
 Partial Public Class Form1

@@ -10,7 +10,6 @@ Imports DevExpress.XtraScheduler
 Partial Public Class Form1
     Inherits System.Windows.Forms.Form
 
-    Private Property S As SoundClass
 
 #Region "Shortcuts"
     ''' <summary>
