@@ -23,7 +23,7 @@ Partial Public Class Form1
     Private NTPSyncDone As Boolean = False
     Private NTPSyncToDo As Boolean = False
     Private NTPSyncBusy As Boolean = False
-    Private NewsFile As Uri = New Uri("http://news.example/apps/pc_shutdown/news/index.htm")
+    Private NewsFile As Uri = New Uri(GetSetting("Shutdown_Manager", "Options", "NewsURL", "http://news.example/apps/pc_shutdown/news/index.htm"))
     Private NewsFileBis As Uri = New Uri(Application.StartupPath & "\index.htm")
     Private NewsFileTer As Uri = New Uri(Application.StartupPath & "\index_temp.htm")
     Private ClosedByButtons As Boolean = False

@@ -166,7 +166,7 @@ L0:
 
         Try
             Application.DoEvents()
-            Dim URLversion As String = "http://www.shutdown-vendor.example/apps/pc_shutdown/version.log"
+            Dim URLversion As String = GetSetting("Shutdown_Manager", "Options", "UpdateURL", "http://www.shutdown-vendor.example/apps/pc_shutdown/version.log")
 
             Application.DoEvents()
             Dim myWebClient As New System.Net.WebClient
