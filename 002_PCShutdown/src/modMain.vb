@@ -165,9 +165,9 @@ Module modMain
             Case 1
                 MessageBox.Show("Only letters and digits can be used in a password.", "Shutdown Scheduler - Password Protection", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Case 2
-                MessageBox.Show("Only letters, digits, underscores and spaces can be used in the user name." & vbCrLf & "The name cannot begin with a space.", "TalriNo.be Shutdown Scheduler - Shared Notes", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                MessageBox.Show("Only letters, digits, underscores and spaces can be used in the user name." & vbCrLf & "The name cannot begin with a space.", "Shutdown Scheduler - Shared Notes", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Case 4
-                MessageBox.Show("Only letters, digits, spaces and the characters _ ' - . @ # can be used in the note subject." & vbCrLf & "The subject cannot begin with a space.", "TalriNo.be Shutdown Scheduler - Shared Notes", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+                MessageBox.Show("Only letters, digits, spaces and the characters _ ' - . @ # can be used in the note subject." & vbCrLf & "The subject cannot begin with a space.", "Shutdown Scheduler - Shared Notes", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
         End Select
     End Sub
 

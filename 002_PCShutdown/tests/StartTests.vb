@@ -1,0 +1,33 @@
+Imports PC_Shutdown.My
+
+' The program's start (P0) and the logs that every job writes (P17), through Form1 as the program opens it.
+Public Module Started
+    ''' <summary>Form1 as the program makes it (its default instance), loaded and shown once.</summary>
+    Public Function MainForm() As Form1
+        Dim f As Form1 = MyProject.Forms.Form1
+        If Not f.Visible Then f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+End Module
+
+Public Class StartTests
+    <Fact>
+    Public Sub LoadClearsLoadingAndStartsTheHeartbeat()
+        Dim f As Form1 = MainForm()
+        Assert.True(f.Timer2.Enabled)
+        Dim before As String = f.SimpleButton40.Text
+        Threading.Thread.Sleep(1100)
+        Application.DoEvents()
+        Assert.NotEqual(before, f.SimpleButton40.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SaveLogsThenLoadLogsShowsTodaysLine()
+        Dim f As Form1 = MainForm()
+        SaveLogs("Test line " & Now.Ticks)
+        f.LoadLogs()
+        Assert.Contains(Format(Now, "dddd dd MMMM yyyy"), f.MemoExEdit2.Text)
+        Assert.Contains("Test line", f.MemoExEdit2.Text)
+    End Sub
+End Class
