@@ -185,6 +185,8 @@ Partial Class Form1
         Me.PanelControl24.Controls.Add(Me.PictureEdit8)
         Me.PanelControl24.Controls.Add(Me.Label71)
         Me.PanelControl24.Controls.Add(Me.SimpleButton39)
+        ' The lock panel covers the window; its children are placed and anchored for that size.
+        Me.PanelControl24.Dock = System.Windows.Forms.DockStyle.Fill
         Me.PanelControl24.Location = New System.Drawing.Point(3, 3)
         Me.PanelControl24.LookAndFeel.SkinName = "Money Twins"
         Me.PanelControl24.LookAndFeel.UseDefaultLookAndFeel = False

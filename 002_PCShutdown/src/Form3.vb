@@ -88,7 +88,7 @@ Public Class Form3
     Private Sub Form3_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         ' KeyPreview lets the form see keys before the text box, so Escape closes from anywhere.
         AuToHideToTrayLastTime = Now()
-        If e.KeyCode = Keys.Escape Then Me.Close()
+        If e.KeyCode = Keys.Escape Then FormIsClosing = True : Me.Close()
     End Sub
 
     'FORM LOAD
@@ -125,6 +125,7 @@ Public Class Form3
 
     Private Sub SimpleButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
         Admin_ProtectionBis_Matches = False
+        FormIsClosing = True
         Me.Close()
     End Sub
 
@@ -152,6 +153,7 @@ Public Class Form3
             Form1.LoadLogs()
         Else
             ' The rest of this branch still runs after Close returns.
+            FormIsClosing = True
             Me.Close()
             SaveLogs("Settings access granted")
             Form1.LoadLogs()
@@ -172,9 +174,11 @@ Public Class Form3
     End Sub
 
     ''' <summary>
-    ''' Enter (ValidateOnEnterKey) or leaving the box also submits the password.
+    ''' Enter (ValidateOnEnterKey) or leaving the box also submits the password; the validation
+    ''' that closing the form runs does not (FormIsClosing is set before each Close).
     ''' </summary>
     Private Sub TextEdit8_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextEdit8.Validated
+        If FormIsClosing Then Exit Sub
         UnlockTry()
     End Sub
 

@@ -26,6 +26,8 @@ namespace DevExpress.XtraEditors
         public AppearanceObject Appearance { get; }
         public LookAndFeelSettings LookAndFeel { get; } = new LookAndFeelSettings();
         public bool AllowFocus { get { return GetStyle(ControlStyles.Selectable); } set { SetStyle(ControlStyles.Selectable, value); } }
+        // Button.PerformClick asks CanSelect, which AllowFocus = False turns off; a button that takes no focus still clicks.
+        public new void PerformClick() { if (Enabled && Visible) OnClick(EventArgs.Empty); }
         public new ImageCollection ImageList { get { return images; } set { images = value; ShowListImage(); } }
         public new int ImageIndex { get { return imageIndex; } set { imageIndex = value; ShowListImage(); } }
         public HorzAlignment ImageAlignment
@@ -41,6 +43,16 @@ namespace DevExpress.XtraEditors
         void ShowListImage()
         {
             if (images != null && imageIndex >= 0 && imageIndex < images.Images.Count) Image = images.Images[imageIndex];
+        }
+
+        // Mono's button leaves out a caption whose line is taller than the button's inside (a
+        // 20-pixel button on a form that is not scaled); the library's button shows it.
+        protected override void OnPaint(PaintEventArgs e)
+        {
+            base.OnPaint(e);
+            if (Type.GetType("Mono.Runtime") != null && Image == null && Text.Length > 0 && Height - 8 <= Font.Height)
+                TextRenderer.DrawText(e.Graphics, Text, Font, ClientRectangle, Enabled ? ForeColor : SystemColors.GrayText,
+                    TextFormatFlags.HorizontalCenter | TextFormatFlags.VerticalCenter | TextFormatFlags.SingleLine);
         }
     }
 
@@ -98,9 +110,33 @@ namespace DevExpress.XtraEditors
         public MemoEdit() { Multiline = true; ScrollBars = ScrollBars.Vertical; }
     }
 
-    public class MemoExEdit : TextEdit { }
+    // The library's memo popup: a click on the editor shows the whole text in a multi-line box of
+    // Properties.PopupStartSize; closing the popup puts an edit back unless the editor is read-only.
+    public class MemoExEdit : TextEdit
+    {
+        protected override void OnClick(EventArgs e)
+        {
+            base.OnClick(e);
+            var box = new TextBox { Multiline = true, ScrollBars = ScrollBars.Both, ReadOnly = ReadOnly, BackColor = BackColor, Font = Font, Text = Text };
+            box.Size = Properties.PopupStartSize.IsEmpty ? new Size(Width, 150) : Properties.PopupStartSize;
+            var popup = new ToolStripDropDown { Padding = Padding.Empty };
+            popup.Items.Add(new ToolStripControlHost(box) { Padding = Padding.Empty, AutoSize = false, Size = box.Size });
+            popup.Closed += (s, a) => { if (!ReadOnly) Text = box.Text; };
+            popup.Show(this, 0, Height);
+        }
+    }
 
-    public class CalcEdit : TextEdit { }
+    // The library's calculator editor: Enter works out the arithmetic typed in it ("12*3+4" gives 40).
+    public class CalcEdit : TextEdit
+    {
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            base.OnKeyDown(e);
+            if (e.KeyCode != Keys.Enter) return;
+            try { Text = Convert.ToString(new System.Data.DataTable().Compute(Text, null)); }
+            catch (Exception) { }
+        }
+    }
 
     public class HyperLinkEdit : LinkLabel
     {
@@ -154,8 +190,9 @@ namespace DevExpress.XtraEditors
         public TimeEdit() { Properties = new RepositoryItemTextEdit(this); ShowUpDown = true; }
 
         public RepositoryItemTextEdit Properties { get; }
-        // A time alone (day 1 of year 1) is put on today, inside the picker's range.
-        public DateTime Time { get { return Value; } set { Value = value < MinDate ? DateTime.Today + value.TimeOfDay : value; } }
+        // A time alone (day 1 of year 1) is put on today, inside the picker's range; Time gives the
+        // time back on day 1, as the callers compare it with TimeOfDay.
+        public DateTime Time { get { return DateTime.MinValue + Value.TimeOfDay; } set { Value = value < MinDate ? DateTime.Today + value.TimeOfDay : value; } }
         public object EditValue { get { return Time; } set { Time = Convert.ToDateTime(value); } }
         public event EventHandler EditValueChanged;
 
