@@ -169,6 +169,7 @@ Partial Public Class Form1
                 PanelControl34.Visible = False
                 SimpleButton53.Visible = True
                 SimpleButton49.Visible = True
+                SimpleButton54.Visible = True
                 SimpleButton55.Visible = True
                 ' Enabled only when at least one note exists.
                 If ListBoxControl4.ItemCount > 0 Then SimpleButton53.Enabled = True

@@ -88,8 +88,9 @@ Partial Public Class Form1
             Try
                 If SharedNotestDataPath <> "" Then
                     ' FileSystemWatcher.Path throws if the folder does not exist. An unreachable
-                    ' share therefore lands in the Catch and shows as Disconnected.
-                    .Path = SharedNotestDataPath & "\Shared Notes"
+                    ' share therefore lands in the Catch and shows as Disconnected. Path.Combine: the
+                    ' watcher takes a "\" literally where the system's separator is "/".
+                    .Path = IO.Path.Combine(SharedNotestDataPath, "Shared Notes")
                 End If
                 If SharedNotestDataPath <> "" Then
                     .EnableRaisingEvents = True

@@ -133,11 +133,12 @@ Partial Public Class Form1
         ' Placed after the Try so BeginUpdate is always paired with EndUpdate, even when reading
         ' fails.
         ListBoxControl4.Items.EndUpdate()
-        NotesPanelDisplay()
 
         DisplayExtClockNotesTotal = ListBoxControl4.ItemCount
 
         CheckReadNotes()
+        ' After CheckReadNotes, so the panel counts the unread notes of this load.
+        NotesPanelDisplay()
     End Sub
 
     Public Sub NotesPanelDisplay()

@@ -374,6 +374,7 @@ Partial Public Class Form1
         CheckingNetworkFiles = True
         Dim NetworkNotesPath As New IO.DirectoryInfo(SharedNotestDataPath & "\Shared Notes\Notes List\")
         Dim netFiles() As System.IO.FileInfo
+        ' nf.Name: the file name alone, which FileInfo.ToString gives on Windows and not on Mono.
         netFiles = NetworkNotesPath.GetFiles("*.ssn")
         Dim nf As System.IO.FileInfo
 
@@ -394,7 +395,7 @@ Partial Public Class Form1
 
         For Each nf In netFiles
 
-            If Mid(nf.ToString, 1, 10) = "SSSN_Data_" Then
+            If Mid(nf.Name, 1, 10) = "SSSN_Data_" Then
 
                 Try
 
@@ -405,10 +406,10 @@ Partial Public Class Form1
                         ' The share file name minus its four-character ".ssn" extension is the
                         ' note key; a match means the note already exists locally and is only
                         ' re-saved if its last-edit stamp differs.
-                        If Mid(nf.ToString, 1, Len(nf.ToString) - 4) = Notes(LoopLv, 0) Then
+                        If Mid(nf.Name, 1, Len(nf.Name) - 4) = Notes(LoopLv, 0) Then
 
                             zz1 = 0
-                            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Notes Data\" & nf.ToString)
+                            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Notes Data\" & nf.Name)
 
                                 Do
                                     zz1 = zz1 + 1
@@ -423,7 +424,7 @@ Partial Public Class Form1
 
                             End Using
 
-                            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Data\" & nf.ToString, System.Text.Encoding.UTF8)
+                            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Data\" & nf.Name, System.Text.Encoding.UTF8)
 
                                 zz1 = 8
                                 ReDim Preserve NTSitems(8)
@@ -442,12 +443,12 @@ Partial Public Class Form1
 
                             End Using
 
-                            If NTSitems(7) <> GetSetting(SettingNotes, Mid(nf.ToString, 1, Len(nf.ToString) - 4), "N_Reminder_LastEdit") Then
+                            If NTSitems(7) <> GetSetting(SettingNotes, Mid(nf.Name, 1, Len(nf.Name) - 4), "N_Reminder_LastEdit") Then
 
-                                SaveNoteToReg(tim, NTSitems(1), CSng(NTSitems(4)), True, CBool(NTSitems(5)), CBool(NTSitems(6)), False, Now.Date, Now.Date, NTSitems(3), NTSitems(8), Mid(nf.ToString, 1, Len(nf.ToString) - 4), True, NTSitems(2), NTSitems(7), False)
+                                SaveNoteToReg(tim, NTSitems(1), CSng(NTSitems(4)), True, CBool(NTSitems(5)), CBool(NTSitems(6)), False, Now.Date, Now.Date, NTSitems(3), NTSitems(8), Mid(nf.Name, 1, Len(nf.Name) - 4), True, NTSitems(2), NTSitems(7), False)
                                 TotEdited = TotEdited + 1
                                 ReDim Preserve NetworkEditedNotes(TotEdited)
-                                NetworkEditedNotes(TotEdited) = Mid(nf.ToString, 1, Len(nf.ToString) - 4)
+                                NetworkEditedNotes(TotEdited) = Mid(nf.Name, 1, Len(nf.Name) - 4)
                                 ChangesMadeOnNetwork = True
 
                             End If
@@ -472,7 +473,7 @@ Partial Public Class Form1
             ' Reached for files without the "SSSN_Data_" prefix and for files not found in the
             ' local list; every such file is imported unconditionally.
             zz1 = 0
-            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Notes Data\" & nf.ToString)
+            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Notes Data\" & nf.Name)
 
                 Do
                     zz1 = zz1 + 1
@@ -485,7 +486,7 @@ Partial Public Class Form1
 
             End Using
 
-            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Data\" & nf.ToString, System.Text.Encoding.UTF8)
+            Using reader As New IO.StreamReader(SharedNotestDataPath & "\Shared Notes\Data\" & nf.Name, System.Text.Encoding.UTF8)
 
                 zz1 = 8
                 ReDim Preserve NTSitems(8)
@@ -501,7 +502,7 @@ Partial Public Class Form1
 
             End Using
 
-            SaveNoteToReg(tim, NTSitems(1), CSng(NTSitems(4)), True, CBool(NTSitems(5)), CBool(NTSitems(6)), False, Now.Date, Now.Date, NTSitems(3), NTSitems(8), Mid(nf.ToString, 1, Len(nf.ToString) - 4), True, NTSitems(2), NTSitems(7), False)
+            SaveNoteToReg(tim, NTSitems(1), CSng(NTSitems(4)), True, CBool(NTSitems(5)), CBool(NTSitems(6)), False, Now.Date, Now.Date, NTSitems(3), NTSitems(8), Mid(nf.Name, 1, Len(nf.Name) - 4), True, NTSitems(2), NTSitems(7), False)
             ChangesMadeOnNetwork = True
 
 NextNetworkFile:
