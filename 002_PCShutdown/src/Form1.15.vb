@@ -342,10 +342,10 @@ Partial Public Class Form1
         If TextEdit4.Text = "" Then
             CheckEdit23.Checked = False
             CheckEdit23.Enabled = False
-            SimpleButton1.Enabled = False
+            SimpleButton26.Enabled = False
         Else
             CheckEdit23.Enabled = True
-            SimpleButton1.Enabled = True
+            SimpleButton26.Enabled = True
         End If
         ServerAddress = TextEdit4.Text
         SaveSetting("Shutdown_Manager", "Options", "ServerAddress", ServerAddress)
