@@ -225,9 +225,8 @@ Partial Public Class Form1
         ProgressBarControl11.Position = HScrollBar4.Value
         SaveSetting("Shutdown_Manager", "Options", "DisplayTrayControlOpacity", CStr(HScrollBar4.Value))
 
-        ' The opacity reaches Form9 only while DisplayExtClock is set. If that fails, the saved
-        ' value still stands.
-        If DisplayExtClock = True Then
+        ' The opacity reaches Form9 while it is shown. If that fails, the saved value still stands.
+        If Form9.Visible = True Then
             Try
                 Form9.IniOpacity(HScrollBar4.Value)
             Catch ex As Exception

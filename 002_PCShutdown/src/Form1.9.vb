@@ -281,8 +281,12 @@ Partial Public Class Form1
 #Region "Schedule options"
     Public Sub iniCDTrayOptions()
         ' _drives must be filled before binding, because uxDrive shows it and lockatstart indexes
-        ' it by the same position.
-        GetDrives()
+        ' it by the same position. Where WMI is missing GetDrives throws and the list stays empty,
+        ' but the options below still come back.
+        Try
+            GetDrives()
+        Catch ex As Exception
+        End Try
 
         uxDrive.DataSource = _drives
         uxDrive.DisplayMember = "FancyName"

@@ -4,6 +4,9 @@ Imports PC_Shutdown.My
 Public Module Started
     ''' <summary>Form1 as the program makes it (its default instance), loaded and shown once.</summary>
     Public Function MainForm() As Form1
+        ' The update check (Timer5) and the news page (Timer8) go to this machine, never outside.
+        If GetSetting("Shutdown_Manager", "Options", "UpdateURL", "") = "" Then SaveSetting("Shutdown_Manager", "Options", "UpdateURL", "http://127.0.0.1:9/apps/pc_shutdown/version.log")
+        If GetSetting("Shutdown_Manager", "Options", "NewsURL", "") = "" Then SaveSetting("Shutdown_Manager", "Options", "NewsURL", "http://127.0.0.1:9/apps/pc_shutdown/news/index.htm")
         Dim f As Form1 = MyProject.Forms.Form1
         If Not f.Visible Then f.Show()
         Application.DoEvents()
