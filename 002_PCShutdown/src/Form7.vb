@@ -183,6 +183,9 @@ Public Class Form7
             Me.Timer1.Enabled = False
             Me.AllowedToClose = True
             Me.Close()
+            ' FormClosing has disposed the form: pumping messages now keeps ShowDialog from
+            ' returning under Mono, and TurnOff would never enable the tray menus again.
+            Exit Sub
         End If
 
         Application.DoEvents()

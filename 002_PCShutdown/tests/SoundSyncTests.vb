@@ -31,7 +31,8 @@ Public Class SoundSyncTests
     ' Starts stubs/name (beside stubs/bin on PATH) and waits until port listens.
     Private Shared Function Serve(ByVal name As String, ByVal port As Integer, ByVal args As String) As Process
         Dim bin As String = Environment.GetEnvironmentVariable("PATH").Split(":"c).First(Function(d) File.Exists(Path.Combine(d, "..", name)))
-        Serve = Process.Start("python3", Path.Combine(bin, "..", name) & " " & args)
+        ' Its output goes to this process, so a server left behind holds no pipe of the runner's.
+        Serve = Process.Start(New ProcessStartInfo("python3", Path.Combine(bin, "..", name) & " " & args) With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
         Pump(5000, Function() File.ReadAllText("/proc/net/tcp").Contains(":" & port.ToString("X4") & " 00000000:0000 0A"))
     End Function
 
