@@ -100,16 +100,16 @@ Partial Public Class Form1
                 Dim Memoire_Utilise_MB As Integer = CInt(Memoire_Libre / 1024 ^ 2)
                 Dim TotalMemoire_MB As Integer = CInt(TotalMemoire / 1024 ^ 2)
                 Dim Memoire_Libre_pourcent As Integer = CInt(100 / (TotalMemoire / Memoire_Libre))
-                ' Maximum and Position are Integer. A byte count above Integer.MaxValue (about 2
-                ' GB) makes CInt throw, and the catch below then shows NA.
-                ProgressBarControl4.Properties.Maximum = CInt(TotalMemoire)
+                ' Maximum and Position are Integer, so the bars count in MB: a byte count above
+                ' Integer.MaxValue (about 2 GB) would not fit.
+                ProgressBarControl4.Properties.Maximum = TotalMemoire_MB
                 If Not (Local_RAM_Settings_Free) Then
-                    ProgressBarControl4.Position = CInt(TotalMemoire - Memoire_Libre)
+                    ProgressBarControl4.Position = TotalMemoire_MB - Memoire_Utilise_MB
                     ' Used MB is total MB minus available MB. For example, 1536 total and 512
                     ' available gives "1024 MB used on 1536 MB".
                     Label75.Text = CStr(TotalMemoire_MB - Memoire_Utilise_MB) & " MB used on " & CStr(TotalMemoire_MB) & " MB"
                 ElseIf Local_RAM_Settings_Free Then
-                    ProgressBarControl4.Position = CInt(Memoire_Libre)
+                    ProgressBarControl4.Position = Memoire_Utilise_MB
                     Label75.Text = CStr(Memoire_Utilise_MB) & " MB available on " & CStr(TotalMemoire_MB) & " MB"
                 End If
             Catch ex As Exception
@@ -122,16 +122,16 @@ Partial Public Class Form1
                 Dim TotalMemoire As ULong = My.Computer.Info.TotalPhysicalMemory
                 Dim Memoire_Utilise_MB As Integer = CInt(Memoire_Libre / 1024 ^ 2)
                 Dim TotalMemoire_MB As Integer = CInt(TotalMemoire / 1024 ^ 2)
-                ProgressBarControl5.Properties.Maximum = CInt(TotalMemoire)
-                ProgressBarControl5.Position = CInt(SMemory)
-                ProgressBarControl12.Properties.Maximum = CInt(TotalMemoire)
-                ProgressBarControl12.Position = CInt(SMemory)
+                ProgressBarControl5.Properties.Maximum = TotalMemoire_MB
+                ProgressBarControl5.Position = CInt(SMemory / 1024 ^ 2)
+                ProgressBarControl12.Properties.Maximum = TotalMemoire_MB
+                ProgressBarControl12.Position = CInt(SMemory / 1024 ^ 2)
                 Label78.Text = CStr(CInt(SMemory / 1024 ^ 2)) & " MB on " & CStr(TotalMemoire_MB) & " MB"
                 Label139.Text = CStr(CInt(SMemory / 1024 ^ 2)) & " MB"
                 ' The maximum here is used physical memory, so this bar shows this process's share
                 ' of the memory in use.
-                ProgressBarControl7.Properties.Maximum = CInt(TotalMemoire - Memoire_Libre)
-                ProgressBarControl7.Position = CInt(SMemory)
+                ProgressBarControl7.Properties.Maximum = TotalMemoire_MB - Memoire_Utilise_MB
+                ProgressBarControl7.Position = CInt(SMemory / 1024 ^ 2)
                 Label72.Text = CStr(CInt(SMemory / 1024 ^ 2)) & " MB on " & CStr(TotalMemoire_MB - Memoire_Utilise_MB) & " MB"
                 ' Dividing by 1024 ^ 2 and multiplying by 1024 gives kilobytes, truncated by Int.
                 ' For example, 5,242,880 bytes shows "5.000 MB (5120K)".
@@ -161,10 +161,10 @@ Partial Public Class Form1
                 Dim TotalMemoire As ULong = My.Computer.Info.TotalPhysicalMemory
                 Dim MemWorkSet As Double = RamAverage
                 Dim TotalMemoire_MB As Integer = CInt(TotalMemoire / 1024 ^ 2)
-                ProgressBarControl6.Properties.Maximum = CInt(TotalMemoire)
-                ProgressBarControl6.Position = CInt(MemWorkSet)
-                ProgressBarControl10.Properties.Maximum = CInt(TotalMemoire)
-                ProgressBarControl10.Position = CInt(MemWorkSet)
+                ProgressBarControl6.Properties.Maximum = TotalMemoire_MB
+                ProgressBarControl6.Position = CInt(MemWorkSet / 1024 ^ 2)
+                ProgressBarControl10.Properties.Maximum = TotalMemoire_MB
+                ProgressBarControl10.Position = CInt(MemWorkSet / 1024 ^ 2)
                 If RAMAverageAsInteger Then
                     Label76.Text = CStr(CInt(MemWorkSet / 1024 ^ 2)) & " MB"
                 End If
@@ -245,11 +245,11 @@ Partial Public Class Form1
                 End Select
                 Application.DoEvents()
             Next Obj
-            ' The error flag is cleared only after the whole enumeration completes. Only
-            ' ManagementException is handled here, and any other exception goes back to the
-            ' caller.
+            ' The error flag is cleared only after the whole enumeration completes. Any failure
+            ' of the query (a ManagementException, or NotImplementedException where WMI is
+            ' missing) leaves the bar empty without a title.
             Checking_CPU_Temp_InError = False
-        Catch ex As ManagementException
+        Catch ex As Exception
             Checking_CPU_Temp_InError = True
             ProgressBarControl9.Position = 0
             ProgressBarControl9.Properties.EditFormat.FormatString = ""

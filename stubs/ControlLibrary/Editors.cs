@@ -332,7 +332,6 @@ namespace DevExpress.XtraEditors
 
         public CheckedListBoxControl()
         {
-            CheckOnClick = true;
             Appearance = new AppearanceObject(this);
             Items = new CheckedListBoxItemCollection(this);
         }
