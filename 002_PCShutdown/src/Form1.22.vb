@@ -336,6 +336,8 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label10.Click
+        ' As for the website link: with no mail program to open the address, the click does nothing.
+        On Error Resume Next
         Process.Start("mailto:" & "support@vendor.example")
     End Sub
 

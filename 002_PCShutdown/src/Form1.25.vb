@@ -37,6 +37,8 @@ Partial Public Class Form1
         ContextMenuStrip1.Enabled = False
         Dim frmSysInfo As New frmSysInfo
         frmSysInfo.ShowDialog()
+        ' The window is disposed once closed, which stops its timers.
+        frmSysInfo.Dispose()
         ContextMenuStrip1.Enabled = True
     End Sub
     Private Sub SimpleButton70_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton70.Click

@@ -49,8 +49,9 @@ Public Class frmSysInfo
             ' Records the time of this user action in AuToHideToTrayLastTime, as every button
             ' handler here does.
             AuToHideToTrayLastTime = Now
+            ' Not disposed here: a dialog that disposes itself inside its own ShowDialog can
+            ' leave that loop running, its owner disabled, under Mono.
             Me.Hide()
-            Me.Dispose()
             Me.Close()
             Exit Sub
         End If
@@ -734,7 +735,6 @@ NextItem:
     Private Sub SimpleButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SimpleButton3.Click
         AuToHideToTrayLastTime = Now
         Me.Hide()
-        Me.Dispose()
         Me.Close()
     End Sub
 
