@@ -319,6 +319,7 @@ Partial Public Class Form1
             Dim FormT As New Form7
             FormT.ShowDialog()
             FormT.Focus()
+            FormT.Dispose()
         ElseIf Not (CBool(GetSetting("Shutdown_Manager", "Options", "Delay_Turnoff_Monitor", CStr(True)))) Then
             Dim winHDL As IntPtr
             winHDL = Me.Handle

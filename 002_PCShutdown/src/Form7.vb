@@ -183,8 +183,8 @@ Public Class Form7
             Me.Timer1.Enabled = False
             Me.AllowedToClose = True
             Me.Close()
-            ' FormClosing has disposed the form: pumping messages now keeps ShowDialog from
-            ' returning under Mono, and TurnOff would never enable the tray menus again.
+            ' Pumping messages after Close can keep ShowDialog from returning under Mono, and
+            ' TurnOff would never enable the tray menus again.
             Exit Sub
         End If
 
@@ -291,7 +291,8 @@ Public Class Form7
         ' This is set on every allowed close, including Cancel, so Cancel sets
         ' T_Off_Monitor_Allowed_Cancel before calling Close.
         T_Off_Monitor_Allowed = True
-        Me.Dispose()
+        ' The caller disposes it once ShowDialog has returned: under Mono a dialog that disposes
+        ' itself while closing can keep ShowDialog from returning.
         FlushMemory()
     End Sub
 
