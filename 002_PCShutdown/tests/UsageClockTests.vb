@@ -152,7 +152,7 @@ Public Class UsageClockTests
             Raise(c, New KeyEventArgs(Keys.F1), "OnKeyDown")
             Assert.Same(f.XtraTabPage6, f.XtraTabControl1.SelectedTabPage)
             ' Within ClockDockScale (15) of the left edge it snaps to it, and the place is saved.
-            c.Left = 100 : c.DownWin(50, 5) : c.MoveWin(-34, 5)
+            c.Top = (Screen.PrimaryScreen.WorkingArea.Height - c.Height) \ 2 : c.Left = 100 : c.DownWin(50, 5) : c.MoveWin(-34, 5)
             Assert.Equal(16, c.Left)
             c.Left = 100 : c.MoveWin(-36, 5)
             Assert.Equal("0", GetSetting("Shutdown_Manager", "Forms_Positions", "Form4_Left_Pos", ""))
