@@ -74,8 +74,13 @@ namespace DevExpress.XtraScheduler {
             return new Appointment(AppointmentType.Occurrence, pattern, recurrenceIndex);
         }
 
-        /// <summary>Replaces an occurrence with a changed or deleted one, which the caller may then edit.</summary>
+        /// <summary>
+        /// Replaces an occurrence with a changed or deleted one, which the caller may then edit;
+        /// null where the rule has no such occurrence.
+        /// </summary>
         public Appointment CreateException(Appointment pattern, AppointmentType type, int recurrenceIndex) {
+            if (GetOccurrence(pattern, recurrenceIndex) == null)
+                return null;
             Appointment exception = new Appointment(type, pattern, recurrenceIndex);
             RestoreOccurrence(exception);
             this.exceptions.Add(exception);
@@ -87,11 +92,14 @@ namespace DevExpress.XtraScheduler {
             this.exceptions.RemoveAll(e => IsSameOccurrence(e, apt));
         }
 
-        /// <summary>The appointments that share time with the interval, other than the one given.</summary>
+        /// <summary>
+        /// The appointments that share time with the interval, other than the one given, the same
+        /// occurrence of its pattern, or the occurrences and exceptions of a pattern given.
+        /// </summary>
         public AppointmentBaseCollection GetConflicts(Appointment appointment, TimeInterval interval) {
             AppointmentBaseCollection result = new AppointmentBaseCollection();
             foreach (Appointment apt in GetAppointments(interval.Start, interval.End))
-                if (apt != appointment && !IsSameOccurrence(apt, appointment) && apt.Start < interval.End && apt.End > interval.Start)
+                if (apt != appointment && apt.RecurrencePattern != appointment && !IsSameOccurrence(apt, appointment) && apt.Start < interval.End && apt.End > interval.Start)
                     result.Add(apt);
             return result;
         }

@@ -100,6 +100,7 @@ public class AppointmentStorageTests {
         Assert.Equal(5, week.Count);
         Assert.Contains(changed, week);
         Assert.DoesNotContain(week, a => a.Type == AppointmentType.Occurrence && a.RecurrenceIndex == 2);
+        Assert.Null(storage.Appointments.CreateException(pattern, AppointmentType.ChangedOccurrence, 9));
         Assert.Equal(new[] { changed }, storage.Appointments.GetExceptions(pattern));
         storage.Appointments.RestoreOccurrence(changed);
         Assert.Empty(storage.Appointments.GetExceptions(pattern));
@@ -147,7 +148,9 @@ public class AppointmentStorageTests {
     [Fact]
     public void AnOccurrenceDoesNotConflictWithItself() {
         SchedulerStorage storage = new SchedulerStorage();
-        Appointment second = storage.Appointments.GetOccurrence(Daily(storage, 3), 1);
+        Appointment pattern = Daily(storage, 3);
+        Appointment second = storage.Appointments.GetOccurrence(pattern, 1);
         Assert.Empty(storage.Appointments.GetConflicts(second, new TimeInterval(second.Start, second.End)));
+        Assert.Empty(storage.Appointments.GetConflicts(pattern, new TimeInterval(pattern.Start, pattern.End)));
     }
 }
