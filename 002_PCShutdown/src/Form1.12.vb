@@ -331,6 +331,7 @@ Partial Public Class Form1
       If NextAct = "SB" Then NextActionMsg = "going on standby"
       SaveLogs("Computer " & NextActionMsg & " by user action")
       LoadLogs()
+      ManageDrives(NextAct)
       If NextAct = "S" Then PC__Shutdown_Restart("s", 0, ForceShutdown)
       If NextAct = "R" Then PC__Shutdown_Restart("r", 0, ForceShutdown)
       If NextAct = "L" Then PC__Shutdown_Restart("l", 0, ForceShutdown)

@@ -294,7 +294,9 @@ Partial Public Class Form1
                 Exit Sub
             End If
         End If
-        ManageDrives()
+        ' A system shutdown that no action of this program started closes the trays as Shutdown;
+        ' a plain Exit closes none.
+        If e.CloseReason = CloseReason.WindowsShutDown And Not AllowedToExit Then ManageDrives("S")
     End Sub
 
 #End Region

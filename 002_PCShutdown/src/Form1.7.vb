@@ -182,13 +182,20 @@ Partial Public Class Form1
 
 
     End Sub
-    Public Sub ManageDrives()
+    Public Sub ManageDrives(ByVal NextAct As String)
 
-
-        ' Both options default to True when never saved, so trays are closed at shutdown unless
+        ' NextAct is the action under way (S, R, L, H or SB); its own box decides.
+        Dim ActionBox As String = "autocloseatshutdown"
+        If NextAct = "R" Then ActionBox = "autocloseatrestart"
+        If NextAct = "L" Then ActionBox = "autocloseatlogoff"
+        If NextAct = "H" Then ActionBox = "autocloseathibern"
+        If NextAct = "SB" Then ActionBox = "autocloseatstandby"
+        ' Both options default to True when never saved, so trays are closed at the action unless
         ' one of them was turned off.
         If (CBool(GetSetting("Shutdown_Manager", "Options", "autocloseat_", CStr(True))) And _
-       CBool(GetSetting("Shutdown_Manager", "Options", "autocloseatshutdown", CStr(True)))) Then
+       CBool(GetSetting("Shutdown_Manager", "Options", ActionBox, CStr(True)))) Then
+            ' Hibernation and standby come back, so they keep the timers running.
+            If NextAct = "H" Or NextAct = "SB" Then : remoteclosetrays() : Exit Sub : End If
             ' shutdown cd-rom
             If uxDrive.ItemCount = 0 Then Exit Sub
             ' The timers are stopped before the trays are loaded, so their ticks cannot run while

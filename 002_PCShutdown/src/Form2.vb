@@ -74,6 +74,7 @@ Public Class Form2
         AllowedToClose = True
         PlannedAppLaunched = False
         RestoreVolume()
+        Form1.ManageDrives(NextAct)
         Select Case NextAct
             Case "R"
                 AllowedToExit = True

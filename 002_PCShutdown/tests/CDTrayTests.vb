@@ -101,7 +101,7 @@ Public Class CDTrayTests
     End Sub
 
     <Fact>
-    Public Sub AutoCloseAfterTheDelayAtStartAndAtShutdown()
+    Public Sub AutoCloseAfterTheDelayAndAtStart()
         PutDrives(1)
         f.CheckEdit82.Checked = True
         f.SpinEdit12.Value = 30
@@ -123,15 +123,43 @@ Public Class CDTrayTests
         Assert.Equal("l lo", Actions(from))
         f.CheckEdit91.Checked = False
         f.CheckEdit92.Checked = False
-        ' At shutdown (FormClosing on exit), with CheckEdit81 and CheckEdit84 set.
-        from = LogLines().Length
-        f.CheckEdit84.Checked = False
-        f.ManageDrives()
-        f.CheckEdit84.Checked = True
-        f.ManageDrives()
-        Assert.Equal("l", Actions(from))
-        f.Timer1.Enabled = True
-        f.Timer2.Enabled = True
+    End Sub
+
+    ' Closes the program as its Exit does, or as a system shutdown does.
+    Private Sub CloseFor(ByVal reason As CloseReason)
+        Dim byButtons As FieldInfo = GetType(Form1).GetField("ClosedByButtons", BindingFlags.NonPublic Or BindingFlags.Instance)
+        byButtons.SetValue(f, True)
+        Admin_Protection_Matches_ForExit = True
+        GetType(Form).GetMethod("OnFormClosing", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New FormClosingEventArgs(reason, False)})
+        byButtons.SetValue(f, False)
+        Admin_Protection_Matches_ForExit = False
+    End Sub
+
+    <Fact>
+    Public Sub TraysCloseByTheBoxOfTheActionUnderWay()
+        PutDrives(2)
+        Try
+            For Each restartBox As Boolean In {True, False}
+                f.CheckEdit85.Checked = restartBox
+                f.CheckEdit84.Checked = Not restartBox
+                Dim from As Integer = LogLines().Length
+                f.RestartToolStripMenuItem1.PerformClick()
+                Pump()
+                Dim recorded = From l In LogLines().Skip(from) Where l.Contains("cdb=") Or l.StartsWith("shutdown") Select If(l.StartsWith("shutdown"), l.Substring(0, 11), "l")
+                Assert.Equal(If(restartBox, {"l", "l", "shutdown -r"}, {"shutdown -r"}), recorded)
+                AllowedToExit = False
+            Next
+            Dim exitFrom As Integer = LogLines().Length
+            CloseFor(CloseReason.UserClosing)
+            Assert.Equal("", Actions(exitFrom))
+            CloseFor(CloseReason.WindowsShutDown)
+            Assert.Equal("l l", Actions(exitFrom))
+        Finally
+            AllowedToExit = False
+            f.CheckEdit85.Checked = True
+            f.Timer1.Enabled = True
+            f.Timer2.Enabled = True
+        End Try
     End Sub
 
     <Fact>
