@@ -11,7 +11,7 @@ def main():
     ap.add_argument("--host", default="127.0.0.1")
     ap.add_argument("--port", type=int, default=8080)
     ap.add_argument("--version", default="9.9.9.9")
-    ap.add_argument("--title", default="news", help="title of the news page")
+    ap.add_argument("--title", default="dnsoftnews", help="title of the news page")
     a = ap.parse_args()
     pages = {
         "/apps/pc_shutdown/version.log": ("text/plain", a.version),

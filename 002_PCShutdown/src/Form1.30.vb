@@ -136,6 +136,7 @@ Partial Public Class Form1
         Label118.Visible = AuToCheckUpdates
         LastUpdateCheckDate = GetSetting("Shutdown_Manager", "Options", "LastUpdateCheckDate", "Never")
         AffLastUpdateStat()
+        Label8.Text = Application.ProductVersion
 
         ' System usage and RAM control
         SpinEdit8.Value = RAMAverageToLog / 2

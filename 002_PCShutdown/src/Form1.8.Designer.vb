@@ -131,10 +131,10 @@ Partial Class Form1
         Me.PanelControl11.Appearance.GradientMode = System.Drawing.Drawing2D.LinearGradientMode.ForwardDiagonal
         Me.PanelControl11.Appearance.Options.UseBackColor = True
         Me.PanelControl11.BorderStyle = DevExpress.XtraEditors.Controls.BorderStyles.HotFlat
+        Me.PanelControl11.Controls.Add(Me.GroupBox1)
         Me.PanelControl11.Controls.Add(Me.SpinEdit11)
         Me.PanelControl11.Controls.Add(Me.Label168)
         Me.PanelControl11.Controls.Add(Me.Label153)
-        Me.PanelControl11.Controls.Add(Me.GroupBox1)
         Me.PanelControl11.Controls.Add(Me.CheckEdit69)
         Me.PanelControl11.Controls.Add(Me.SimpleButton60)
         Me.PanelControl11.Controls.Add(Me.CheckEdit25)
@@ -200,7 +200,7 @@ Partial Class Form1
         Me.GroupBox1.Controls.Add(Me.CheckEdit16)
         Me.GroupBox1.Controls.Add(Me.CheckEdit14)
         Me.GroupBox1.Controls.Add(Me.CheckEdit13)
-        Me.GroupBox1.Location = New System.Drawing.Point(95, 124)
+        Me.GroupBox1.Location = New System.Drawing.Point(4, 50)
         Me.GroupBox1.Name = "GroupBox1"
         Me.GroupBox1.Size = New System.Drawing.Size(231, 263)
         Me.GroupBox1.TabIndex = 77

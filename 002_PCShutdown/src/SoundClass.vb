@@ -14,7 +14,7 @@ Public Class SoundClass
         If Muted Then Return MutedLevel
         Dim vol As UInteger
         waveOutGetVolume(IntPtr.Zero, vol)
-        Return CInt((vol And &HFFFFUI) * 100 \ &HFFFFUI)
+        Return CInt((vol And &HFFFFUI) * 100 / &HFFFFUI)
     End Function
 
     Public Sub SetVolume(ByVal Level As Integer)

@@ -528,18 +528,16 @@ Public Class frmSysInfo
 
             TempIndexNb2 = TempIndexNb2 + 1
             ReDim Preserve PrcName(TempIndexNb2)
-            PrcName(TempIndexNb2) = MyProcess.ProcessName
 
 
             TempIndexNb = -1
+            ' A process that ends during the pass throws on its name, and its row is passed over.
             Try
+                PrcName(TempIndexNb2) = MyProcess.ProcessName
                 ' Rows are updated in place rather than cleared and refilled. Several processes
                 ' with the same name share the first matching row, so that row ends up showing the
                 ' working set of the last one enumerated.
                 TempIndexNb = ListBoxControl1.FindString(MyProcess.ProcessName)  'If process name already exists in listbox, stores it's index value. If do not exists = -1.
-            Catch ex As Exception
-                TempIndexNb = -1
-            End Try
 
 
             If DispInMB = True Then
@@ -560,6 +558,9 @@ Public Class frmSysInfo
                     ListBoxControl1.Items(TempIndexNb) = MyProcess.ProcessName & " (" & Int((MyProcess.WorkingSet64 / 1024 ^ 2) * 1024) & "K" & ")"
                 End If
             End If
+            Catch ex As Exception
+                TempIndexNb = -1
+            End Try
 
         Next
         ListBoxControl1.EndUpdate()

@@ -169,11 +169,17 @@ Public Class RemotePasswordTests
             f.Protection()
             Assert.True(f.PanelControl24.Visible)
             Assert.True(f.PanelControl24.Width > f.XtraTabControl1.Width)
+            ' Enter submits what is typed: a wrong password is refused, the right one unlocks.
             OnDialog(Sub(d)
-                         CType(d, Form3).TextEdit8.Text = "abc1"
-                         CType(d, Form3).SimpleButton1.PerformClick()
+                         Dim box As Control = CType(d, Form3).TextEdit8
+                         For Each typed As String In {"bad", "abc1"}
+                             If typed = "bad" Then CloseMessage()
+                             box.Text = typed
+                             GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(box, {New KeyEventArgs(Keys.Enter)})
+                         Next
                      End Sub)
             f.SimpleButton38.PerformClick()
+            Assert.StartsWith("Access denied.", Said)
             Assert.False(f.PanelControl24.Visible)
             Assert.True(Admin_Protection_Matches And Admin_Protection_Matches_ForExit)
             f.CheckEdit31.Checked = False

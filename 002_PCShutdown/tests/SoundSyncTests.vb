@@ -62,14 +62,15 @@ Public Class SoundSyncTests
         Dim f As Form1 = Page(Function(g) g.ListBoxControl2, 1)
         Dim target As Integer = f.HScrollBar1.Value
         Try
-            f.HScrollBar2.Value = 40
-            Assert.Contains("winmm waveOutSetVolume 0x66666666", Stub())
-            Assert.Equal(40, f.ProgressBarControl1.Position)
+            ' A percent set reads back the same, so the bar doesn't step itself down.
+            f.HScrollBar2.Value = 50
+            Assert.EndsWith("winmm waveOutSetVolume 0x7fff7fff", Stub().Split({vbLf}, StringSplitOptions.RemoveEmptyEntries).Last(Function(l) l.Contains("SetVolume")))
+            Assert.Equal({50, 50}, {f.HScrollBar2.Value, f.ProgressBarControl1.Position})
             Dim n As Integer = Stub().Length
             f.CheckEdit28.Checked = True
             Assert.Contains("winmm waveOutSetVolume 0x00000000", Stub().Substring(n))
             f.HScrollBar1.Value = 70 ' the target can't pass the current volume
-            Assert.Equal("40", GetSetting(S, "Options", "TargetVolume", ""))
+            Assert.Equal("50", GetSetting(S, "Options", "TargetVolume", ""))
         Finally
             f.CheckEdit28.Checked = False
             f.HScrollBar2.Value = 100

@@ -161,6 +161,18 @@ Public Class WindowTests
     End Sub
 
     <Fact>
+    Public Sub TrayDirectActionsLieInTheirPanelAndAboutShowsTheVersion()
+        Dim f As Form1 = Shown(0)
+        f.SimpleButton60.PerformClick()
+        f.SimpleButton65.PerformClick()
+        For Each c As Control In {f.GroupBox1, f.GroupBox2, f.CheckEdit65, f.SimpleButton65, f.SimpleButton59}
+            Assert.True(f.PanelControl11.ClientRectangle.Contains(f.PanelControl11.RectangleToClient(c.RectangleToScreen(c.ClientRectangle))), c.Name)
+        Next
+        f.SimpleButton59.PerformClick()
+        Assert.Equal(Application.ProductVersion, f.Label8.Text)
+    End Sub
+
+    <Fact>
     Public Sub StartWithSystemWritesTheRunKeyAndLogsIt()
         Dim f As Form1 = Shown(0)
         Dim run = Function() Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run").GetValue(S)

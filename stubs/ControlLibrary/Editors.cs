@@ -103,6 +103,16 @@ namespace DevExpress.XtraEditors
             last = Text;
             if (!Properties.Initializing) EditValueChanged?.Invoke(this, EventArgs.Empty);
         }
+
+        // With ValidateOnEnterKey, Enter validates the editor as leaving it does.
+        protected override void OnKeyDown(KeyEventArgs e)
+        {
+            base.OnKeyDown(e);
+            if (e.KeyCode != Keys.Enter || !Properties.ValidateOnEnterKey) return;
+            var validating = new CancelEventArgs();
+            OnValidating(validating);
+            if (!validating.Cancel) OnValidated(EventArgs.Empty);
+        }
     }
 
     public class MemoEdit : TextEdit
