@@ -73,13 +73,15 @@ Public Class SchedulingTests
             ' Today's time passed: tomorrow's entry is not taken.
             c("TimeEdit", d).Time = #12:00:00 AM#
             Assert.Equal({"", "S"}, {Opt("NextSchedule"), Opt("NextAction")})
+            f.TimeEdit8.Time = #11:59:00 PM#
             f.CheckEdit8.Checked = True
             f.ComboBoxEdit10.SelectedItem = "SB"
-            Assert.Equal({"All Week is scheduled", "23:00", "SB"}, {f.Label23.Text, Opt("NextSchedule"), Opt("NextAction")})
+            Assert.Equal({"All Week is scheduled", "23:59", "SB"}, {f.Label23.Text, Opt("NextSchedule"), Opt("NextAction")})
         Finally
             f.CheckEdit17.Checked = False
             For Each k In days : SaveSetting(S, k, "scheduled", "False") : Next
             SaveSetting(S, "Week", "scheduledAction", "S")
+            f.TimeEdit8.Time = #11:00:00 PM#
             f.LoadDaysData()
         End Try
     End Sub
