@@ -137,6 +137,7 @@ Partial Public Class Form1
         LastUpdateCheckDate = GetSetting("Shutdown_Manager", "Options", "LastUpdateCheckDate", "Never")
         AffLastUpdateStat()
         Label8.Text = Application.ProductVersion
+        Label126.Text = GetOSVersion()
 
         ' System usage and RAM control
         SpinEdit8.Value = RAMAverageToLog / 2

@@ -170,6 +170,7 @@ Public Class WindowTests
         Next
         f.SimpleButton59.PerformClick()
         Assert.Equal(Application.ProductVersion, f.Label8.Text)
+        Assert.Equal(GetOSVersion(), f.Label126.Text)
     End Sub
 
     <Fact>
