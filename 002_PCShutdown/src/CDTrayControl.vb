@@ -195,6 +195,7 @@ Public Class CDTrayControl
         ' The output buffer starts as a copy of the input, and the driver writes status and sense
         ' data back into it.
         Runtime.InteropServices.Marshal.Copy(ptr, outBuff, 0, lenStruc)
+        Runtime.InteropServices.Marshal.FreeHGlobal(ptr)
         Dim retBytes As Integer = 0
         ' ** Send the command, either return the buffer or the return bytes
         If DeviceIoControl(_handle, _ioctlSCSIPassThroughDirect, inBuff, inBuff.Length, _
