@@ -272,20 +272,21 @@ Partial Public Class Form1
                 Daytime.SetWindowsClock(Daytime.GetTime)
                 NTPLastSync = Format(Now, "ddd dd MMM yyyy - HH:mm:ss")
                 ' The outcome comes from NTPLastSyncStatus as it stands after SetWindowsClock.
-                ' This handler never assigns it.
+                ' This branch never assigns it.
                 If NTPLastSyncStatus = False Then SaveLogs("Manual Synchronization Failed")
                 If NTPLastSyncStatus = True Then SaveLogs("Manual Synchronization Successful")
                 LoadLogs()
             Else
                 NTPLastSync = Format(Now, "ddd dd MMM yyyy - HH:mm:ss")
-                ' When offline no sync is attempted, so the logged result is whatever status was
-                ' left from before.
+                ' When offline no sync is attempted, so the attempt is recorded as failed.
+                NTPLastSyncStatus = False
                 If NTPLastSyncStatus = False Then SaveLogs("Manual Synchronization Failed (No Internet Connection)")
                 If NTPLastSyncStatus = True Then SaveLogs("Manual Synchronization Successful")
                 LoadLogs()
             End If
         Catch ex As Exception
             NTPLastSync = Format(Now, "ddd dd MMM yyyy - HH:mm:ss")
+            NTPLastSyncStatus = False
             If NTPLastSyncStatus = False Then SaveLogs("Manual Synchronization Failed")
             If NTPLastSyncStatus = True Then SaveLogs("Manual Synchronization Successful")
             LoadLogs()
