@@ -508,7 +508,7 @@ Partial Public Class Form1
 
         ' The check state is saved under the item's path, so Load_Scheduled_Apps restores it on
         ' the next start.
-        SaveSetting("Shutdown_Manager", "App_To_Launch", CheckedListBoxControl2.SelectedItem.ToString, CheckedListBoxControl2.Items(CheckedListBoxControl2.SelectedIndex).CheckState)
+        SaveSetting("Shutdown_Manager", "App_To_Launch", CheckedListBoxControl2.Items(e.Index).ToString, e.State)
 
     End Sub
 

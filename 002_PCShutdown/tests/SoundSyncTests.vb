@@ -106,7 +106,7 @@ Public Class SoundSyncTests
         For Each p As String In {a, b}
             f.TextEdit6.Text = p : f.SimpleButton32.PerformClick()
         Next
-        f.CheckedListBoxControl2.SelectedIndex = 1
+        f.CheckedListBoxControl2.SelectedIndex = 0 ' the row unticked is not the one selected
         f.CheckedListBoxControl2.SetItemChecked(1, False)
         f.Load_Scheduled_Apps()
         Assert.False(f.CheckedListBoxControl2.GetItemChecked(1))

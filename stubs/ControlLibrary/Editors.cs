@@ -375,7 +375,7 @@ namespace DevExpress.XtraEditors
             checking = true;
             SetItemCheckState(e.Index, e.NewValue);
             checking = false;
-            ItemCheck?.Invoke(this, new Controls.ItemCheckEventArgs());
+            ItemCheck?.Invoke(this, new Controls.ItemCheckEventArgs(e.Index, GetItemCheckState(e.Index)));
             e.NewValue = GetItemCheckState(e.Index);
         }
 
