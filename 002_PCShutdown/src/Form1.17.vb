@@ -476,8 +476,9 @@ Partial Public Class Form1
                         Throw ex
                     End Try
                 Else
-                    ' A cancelled dialog clears the saved custom picture path.
-                    SaveSetting("Shutdown_Manager", "Options", "DisplayExtClockCustomPic", "")
+                    ' A cancelled dialog clears the saved custom picture path unless the custom
+                    ' picture is in use.
+                    If Me.ComboBoxEdit14.SelectedIndex <> 1 Then SaveSetting("Shutdown_Manager", "Options", "DisplayExtClockCustomPic", "")
                 End If
             End With
         Catch ex As Exception
