@@ -319,15 +319,14 @@ Partial Public Class Form1
                     Dim Time1 As Date = GetSetting(AreaN, NotesList(ListBoxControl4.SelectedIndex + 1), "N_Reminder_Time", "")
                     Label109.Text = "Reminder set on " & Date1.Date & " at " & Format(Time1, "t")
                 End If
-                ' With no stored N_Public, this label falls back to the user's default option. The
-                ' permission checks above fall back to False instead, so for such a note the label
-                ' can read "Public" while the buttons follow private-note rules.
-                If GetSetting(AreaN, NotesList(ListBoxControl4.SelectedIndex + 1), "N_Public", GetSetting("Shutdown_Manager", "Options", "DefaultSharedNotesPublic", True)) = False Then
+                ' With no stored flag, this label falls back to False, as the permission checks
+                ' above do, so the label and the buttons agree for such a note.
+                If GetSetting(AreaN, NotesList(ListBoxControl4.SelectedIndex + 1), "N_Public", False) = False Then
                     Scope = "Private Note"
                 Else
                     Scope = "Public Note"
-                    If GetSetting(AreaN, NotesList(ListBoxControl4.SelectedIndex + 1), "N_AllowEdit", GetSetting("Shutdown_Manager", "Options", "DefaultSharedNotesAllowEdit", True)) = True Then Scope = Scope & " - Edit allowed"
-                    If GetSetting(AreaN, NotesList(ListBoxControl4.SelectedIndex + 1), "N_AllowDelete", GetSetting("Shutdown_Manager", "Options", "DefaultSharedNotesAllowDelete", False)) = True Then Scope = Scope & " - Delete allowed"
+                    If GetSetting(AreaN, NotesList(ListBoxControl4.SelectedIndex + 1), "N_AllowEdit", False) = True Then Scope = Scope & " - Edit allowed"
+                    If GetSetting(AreaN, NotesList(ListBoxControl4.SelectedIndex + 1), "N_AllowDelete", False) = True Then Scope = Scope & " - Delete allowed"
                 End If
                 ' A pending reminder takes Label109, which pushes the scope text down to Label110.
                 ' Without a reminder, the scope goes in Label109 and Label110 stays empty.
