@@ -368,13 +368,7 @@ EditedNoteReported:
 
     Private Sub FileSystemWatcher1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles FileSystemWatcher1.Disposed
 
-        Try
-            If NetworkAvailable = True Then
-                FileFolderModified()
-            End If
-        Catch ex As Exception
-            Application.DoEvents()
-        End Try
+        ' Disposal of the watcher is not a change on the share, so nothing is reloaded here.
     End Sub
 
     Private Sub FileSystemWatcher1_Error(ByVal sender As Object, ByVal e As System.IO.ErrorEventArgs) Handles FileSystemWatcher1.Error
@@ -438,6 +432,7 @@ EditedNoteReported:
         ' the list. One code is accepted only when the box already has text, so that character can
         ' never start the value. This handler only sets WrongVal; the typed character is actually
         ' refused in EditValueChanging.
+        WrongVal = False
         If (Len(TextEdit13.Text) = 0 And Not Char.IsLetterOrDigit(CChar(e.KeyChar)) And e.KeyChar.GetHashCode() <> 6226015 And e.KeyChar.GetHashCode() <> 524296) Or (Len(TextEdit13.Text) > 0 And Not Char.IsLetterOrDigit(CChar(e.KeyChar)) And e.KeyChar.GetHashCode() <> 6226015 And e.KeyChar.GetHashCode() <> 2097184 And e.KeyChar.GetHashCode() <> 524296) Then
             On Error Resume Next
             WrongVal = True
@@ -570,6 +565,7 @@ EditedNoteReported:
         ' While an existing note is being edited, the title is not validated and typed changes are
         ' never cancelled here.
         If EditingNote = True Then
+            WrongVal = False
             Exit Sub
         End If
         If FormIsLoading = True Then
@@ -601,6 +597,7 @@ EditedNoteReported:
 
         ' Same rule as the TextEdit13 check, but more codes are accepted here. The code allowed
         ' only after the first character again cannot open a title.
+        WrongVal = False
         If (Len(TextEdit17.Text) = 0 And Not Char.IsLetterOrDigit(CChar(e.KeyChar)) And e.KeyChar.GetHashCode() <> 6226015 And e.KeyChar.GetHashCode() <> 524296 And e.KeyChar.GetHashCode() <> 2555943 And e.KeyChar.GetHashCode() <> 2949165 And e.KeyChar.GetHashCode() <> 3014702 And e.KeyChar.GetHashCode() <> 4194368 And e.KeyChar.GetHashCode() <> 2293795) Or (Len(TextEdit17.Text) > 0 And Not Char.IsLetterOrDigit(CChar(e.KeyChar)) And e.KeyChar.GetHashCode() <> 6226015 And e.KeyChar.GetHashCode() <> 2097184 And e.KeyChar.GetHashCode() <> 524296 And e.KeyChar.GetHashCode() <> 2555943 And e.KeyChar.GetHashCode() <> 2949165 And e.KeyChar.GetHashCode() <> 3014702 And e.KeyChar.GetHashCode() <> 4194368 And e.KeyChar.GetHashCode() <> 2293795) Then
             On Error Resume Next
             WrongVal = True
