@@ -238,6 +238,7 @@ Partial Public Class Form1
                         Catch ex As Exception
                             PrintIsErrorAtSend = True
                             swNTS.Close()
+                            Throw
                         End Try
 
                     Catch ex As Exception
@@ -250,6 +251,8 @@ Partial Public Class Form1
 
         Catch ex As Exception
 
+            MessageBox.Show("The note failed to export...", "TalriNo.be Shutdown Scheduler - Shared Notes Error", MessageBoxButtons.OK, MessageBoxIcon.Error, MessageBoxDefaultButton.Button1)
+
         End Try
 
     End Sub
@@ -261,8 +264,15 @@ Partial Public Class Form1
         Dim FileNameNTS As String = StartupLocation & "\Temp.log"
         Dim NotesContentNTS As String = "Provided by TalriNo.be" & Chr(13) & Chr(10) & Chr(13) & Chr(10) & TextEdit16.Text & Chr(13) & Chr(10) & Chr(13) & Chr(10) & MemoEdit3.Text
 
-        ' AppendText adds to any Temp.log already in the startup folder instead of replacing it.
-        Dim swNTS As StreamWriter = File.AppendText(FileNameNTS)
+        ' CreateText replaces any Temp.log already in the startup folder.
+        Dim swNTS As StreamWriter
+
+        Try
+            swNTS = File.CreateText(FileNameNTS)
+        Catch ex As Exception
+            PrintIsErrorAtSend = True
+            Exit Sub
+        End Try
 
         Try
             Log(NotesContentNTS, swNTS)
@@ -276,8 +286,7 @@ Partial Public Class Form1
 
     Shared Sub Log(ByVal NoteToSend As String, ByVal w As TextWriter)
 
-        ' Write errors are ignored here, so callers do not see a failed write through this method.
-        On Error Resume Next
+        ' Write errors are passed on to the caller, which flags the failed write.
 
         w.Write("{0} ", NoteToSend)
         w.Flush()

@@ -164,8 +164,10 @@ Public Class NotesTests
             printed = File.ReadAllText(temp)
             d.DialogResult = DialogResult.OK
         End Sub)
+        File.WriteAllText(temp, "An earlier note") ' left by a print whose Temp.log wasn't deleted
         f.SimpleButton52.PerformClick()
         Assert.EndsWith("To export" & vbCrLf & vbCrLf & "body ", printed)
+        Assert.DoesNotContain("An earlier note", printed)
         Assert.False(File.Exists(temp))
     End Sub
 
