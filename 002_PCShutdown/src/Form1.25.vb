@@ -146,10 +146,9 @@ Partial Public Class Form1
         If PanelControl42.Visible = False Or Me.Visible = False Or XtraTabControl1.SelectedTabPage IsNot XtraTabPage5 Then Exit Sub
 
         Try
-            Dim srv As System.ServiceProcess.ServiceController
             ' With no machine name the controller targets the local machine; reading Status throws
             ' if no "Messenger" service exists, which the Catch shows as unavailable.
-            srv = New System.ServiceProcess.ServiceController()
+            Using srv As New System.ServiceProcess.ServiceController()
             srv.ServiceName = "Messenger"
             Label129.Text = srv.Status ' display the status
             ' A paused service is offered Start, not Continue; pending states disable the button
@@ -206,6 +205,7 @@ Partial Public Class Form1
                     PanelControl43.Appearance.BackColor = Color.Transparent
                     PanelControl43.Appearance.BackColor2 = Color.Black
             End Select
+            End Using
         Catch ex As Exception
             SimpleButton72.Enabled = False
             SimpleButton72.Text = "..."
