@@ -375,14 +375,16 @@ Partial Public Class Form1
         ' 0.
         If Me.Left + (eX - Xs) < DockScale Then
             Me.Left = 0
-        ElseIf Me.Top + (eY - Ys) < DockScale Then
-            Me.Top = 0
         ElseIf Me.Left + (eX - Xs) + Me.Width > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - DockScale Then
             Me.Left = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left = Me.Left + (eX - Xs)
+        End If
+        If Me.Top + (eY - Ys) < DockScale Then
+            Me.Top = 0
         ElseIf Me.Top + (eY - Ys) + Me.Height > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - DockScale Then
             Me.Top = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left = Me.Left + (eX - Xs)
             Me.Top = Me.Top + (eY - Ys)
         End If
     End Sub
@@ -506,7 +508,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub Label71_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Label71.MouseUp
-        DownWin(e.X, e.Y)
+        IsBeingDragged = False
     End Sub
     Private Sub SimpleButton39_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SimpleButton39.MouseDown
         DownWin(e.X, e.Y)
@@ -517,7 +519,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub SimpleButton39_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles SimpleButton39.MouseUp
-        DownWin(e.X, e.Y)
+        IsBeingDragged = False
     End Sub
     Private Sub ShutdownSchedulerToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShutdownSchedulerToolStripMenuItem.Click
         AuToHideToTrayLastTime = Now()

@@ -174,9 +174,9 @@ Partial Public Class Form1
                 TotRamTotal = TotRAM / 1024 / 1024
 
                 Dim CalcTotRamUsed As Integer = CInt(100 / (TotRAM / AvRAM))
-                ProgressBarControl4.Properties.Maximum = TotRAM
-                ' The bar shows used RAM as total minus available, against a maximum of total RAM.
-                ProgressBarControl4.Position = TotRAM - AvRAM
+                ProgressBarControl4.Properties.Maximum = TotRamTotal
+                ' The bar shows used RAM in MB as total minus available, against a maximum of total RAM.
+                ProgressBarControl4.Position = TotRamTotal - PhysicalAvRAM
                 Label75.Text = CStr(TotRamTotal - PhysicalAvRAM) & " MB used on " & CStr(TotRamTotal) & " MB"
             Catch ex As Exception
                 ' Any failure in this block resets the bar to 0 and shows "NA" instead of stopping
@@ -194,15 +194,15 @@ Partial Public Class Form1
                 PhysicalAvRAM = AvRAM / 1024 / 1024
                 TotRamTotal = TotRAM / 1024 / 1024
 
-                ProgressBarControl5.Properties.Maximum = TotRAM
-                ' This bar shows this process's working set against total physical RAM.
-                ProgressBarControl5.Position = WorkSetExact
+                ProgressBarControl5.Properties.Maximum = TotRamTotal
+                ' This bar shows this process's working set against total physical RAM, in MB.
+                ProgressBarControl5.Position = CInt(WorkSetExact / 1024 / 1024)
                 Label78.Text = CInt(WorkSetExact / 1024 / 1024) & " MB on " & CStr(TotRamTotal) & " MB"
 
                 ' This bar shows the same working set against the RAM currently in use (total
                 ' minus available).
-                ProgressBarControl7.Properties.Maximum = (TotRAM - AvRAM)
-                ProgressBarControl7.Position = WorkSetExact
+                ProgressBarControl7.Properties.Maximum = (TotRamTotal - PhysicalAvRAM)
+                ProgressBarControl7.Position = CInt(WorkSetExact / 1024 / 1024)
                 Label72.Text = CInt(WorkSetExact / 1024 / 1024) & " MB on " & CStr(TotRamTotal - PhysicalAvRAM) & " MB"
                 ' Shows MB with three decimals and KB as MB * 1024. For example, 52428800 bytes
                 ' gives "50.000 MB (51200K)".
@@ -232,10 +232,10 @@ Partial Public Class Form1
 
                 RAMAverageToDisplay = RamAverage
                 PhysicalAvRAM = TotRAM / 1024 / 1024
-                ProgressBarControl6.Properties.Maximum = TotRAM
-                ' The bar position is the averaged working set in bytes, against a maximum of
+                ProgressBarControl6.Properties.Maximum = PhysicalAvRAM
+                ' The bar position is the averaged working set in MB, against a maximum of
                 ' total RAM.
-                ProgressBarControl6.Position = RAMAverageToDisplay
+                ProgressBarControl6.Position = CInt(RAMAverageToDisplay / 1024 / 1024)
                 ' RAMAverageAsInteger chooses between whole MB and three decimal places.
                 If RAMAverageAsInteger = True Then
                     Label76.Text = CInt(RAMAverageToDisplay / 1024 / 1024) & " MB"
@@ -306,19 +306,21 @@ Partial Public Class Form1
         AuToHideToTrayLastTime = Now
         If FormIsLoading = True Then Exit Sub
 
-        ' The edge checks are chained with ElseIf, so only the first matching edge is applied and
-        ' the other axis stays put for that event. For example, with DockScale = 20 and a new Left
-        ' of 15, Left becomes 0 and Top does not change.
+        ' The horizontal and vertical edges are checked separately, so each axis snaps or moves on
+        ' its own. For example, with DockScale = 20 and a new Left of 15, Left becomes 0 and Top
+        ' still follows the mouse.
         If Me.Left + (eX - Xs) < DockScale Then
             Me.Left = 0
-        ElseIf Me.Top + (eY - Ys) < DockScale Then
-            Me.Top = 0
         ElseIf Me.Left + (eX - Xs) + Me.Width > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - DockScale Then
             Me.Left = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left = Me.Left + (eX - Xs)
+        End If
+        If Me.Top + (eY - Ys) < DockScale Then
+            Me.Top = 0
         ElseIf Me.Top + (eY - Ys) + Me.Height > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - DockScale Then
             Me.Top = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left = Me.Left + (eX - Xs)
             Me.Top = Me.Top + (eY - Ys)
         End If
 
@@ -429,7 +431,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub Label71_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles Label71.MouseUp
-        DownWin(e.X, e.Y)
+        IsBeingDragged = False
     End Sub
 
     Private Sub SimpleButton39_MouseDown(ByVal sender As Object, ByVal e As MouseEventArgs) Handles SimpleButton39.MouseDown
@@ -441,7 +443,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub SimpleButton39_MouseUp(ByVal sender As Object, ByVal e As MouseEventArgs) Handles SimpleButton39.MouseUp
-        DownWin(e.X, e.Y)
+        IsBeingDragged = False
     End Sub
 #End Region
 

@@ -21,25 +21,25 @@ Public Class Form3
         If FormIsLoading = True Then
             Exit Sub
         End If
-        ' Near an edge only that edge's coordinate is set and the other axis stays put for this
-        ' event. For example, with a 1920-wide working area and the 292-wide form, the right edge
-        ' snaps Left to 1920 - 292 = 1628.
+        ' Near an edge that edge's coordinate is set, and each axis is checked on its own. For
+        ' example, with a 1920-wide working area and the 292-wide form, the right edge snaps Left
+        ' to 1920 - 292 = 1628.
         If Me.Left + (eX - Xs) < DockScale Then
             Me.Left = 0
         Else
-            If Me.Top + (eY - Ys) < DockScale Then
-                Me.Top = 0
+            If (Me.Left + (eX - Xs)) + Me.Width > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - DockScale Then
+                Me.Left = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - Me.Width
             Else
-                If (Me.Left + (eX - Xs)) + Me.Width > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - DockScale Then
-                    Me.Left = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - Me.Width
-                Else
-                    If (Me.Top + (eY - Ys)) + Me.Height > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - DockScale Then
-                        Me.Top = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - Me.Height
-                    Else
-                        Me.Left = Me.Left + (eX - Xs)
-                        Me.Top = Me.Top + (eY - Ys)
-                    End If
-                End If
+                Me.Left = Me.Left + (eX - Xs)
+            End If
+        End If
+        If Me.Top + (eY - Ys) < DockScale Then
+            Me.Top = 0
+        Else
+            If (Me.Top + (eY - Ys)) + Me.Height > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - DockScale Then
+                Me.Top = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - Me.Height
+            Else
+                Me.Top = Me.Top + (eY - Ys)
             End If
         End If
     End Sub

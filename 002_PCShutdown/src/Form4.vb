@@ -368,18 +368,20 @@ TryAgain:
         ' eX - Xs is the mouse offset from the point grabbed on mouse down, measured on the same
         ' control, so adding it keeps that point under the cursor. Within ClockDockScale of an
         ' edge the form snaps flush to it. For example, with ClockDockScale 20 and Left 30, a step
-        ' of -15 gives 15 < 20, so Left becomes 0. Because this is an ElseIf chain, a snapping
-        ' event moves only one axis and drops the other part of the step.
+        ' of -15 gives 15 < 20, so Left becomes 0. Each axis is checked on its own, so a form
+        ' snapped to one edge still follows the mouse along it.
         If Me.Left + (eX - Xs) < ClockDockScale Then 'Left
             Me.Left = 0
-        ElseIf Me.Top + (eY - Ys) < ClockDockScale Then 'Top
-            Me.Top = 0
         ElseIf Me.Left + (eX - Xs) + Me.Width > Screen.PrimaryScreen.WorkingArea.Width - ClockDockScale Then 'Right
             Me.Left = Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left = Me.Left + (eX - Xs)
+        End If
+        If Me.Top + (eY - Ys) < ClockDockScale Then 'Top
+            Me.Top = 0
         ElseIf Me.Top + (eY - Ys) + Me.Height > Screen.PrimaryScreen.WorkingArea.Height - ClockDockScale Then 'Bottom
             Me.Top = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left = Me.Left + (eX - Xs)
             Me.Top = Me.Top + (eY - Ys)
         End If
 

@@ -47,20 +47,22 @@ Public Class Form5
     Public Sub MoveWin(ByVal eX As Integer, ByVal eY As Integer)
         If FormIsLoading = True Then Exit Sub
         ' Offsets are measured in the coordinates of the control under the mouse, matching Xs/Ys
-        ' taken on mouse down. Only one branch runs per move, so a snap drops the other axis for
-        ' that step.
+        ' taken on mouse down. Each axis is checked on its own, so a snap to one edge still lets
+        ' the form follow the mouse along it.
         If Me.Left + (eX - Xs) < DockScale Then
             Me.Left = 0
-        ElseIf Me.Top + (eY - Ys) < DockScale Then
-            Me.Top = 0
         ElseIf Me.Left + (eX - Xs) + Me.Width > Screen.PrimaryScreen.WorkingArea.Width - DockScale Then
             ' Pins the form flush to the right edge, e.g. working width 1920 minus width 292 gives
             ' Left 1628.
             Me.Left = Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left = Me.Left + (eX - Xs)
+        End If
+        If Me.Top + (eY - Ys) < DockScale Then
+            Me.Top = 0
         ElseIf Me.Top + (eY - Ys) + Me.Height > Screen.PrimaryScreen.WorkingArea.Height - DockScale Then
             Me.Top = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left = Me.Left + (eX - Xs)
             Me.Top = Me.Top + (eY - Ys)
         End If
     End Sub

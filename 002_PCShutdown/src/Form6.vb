@@ -128,18 +128,20 @@ Public Class Form6
         If FormIsLoading Then
             Exit Sub
         End If
-        ' Only the first matching branch runs on each move. When the form snaps to one edge, the
-        ' other axis is not moved in that call.
+        ' Each axis is checked on its own, so a form snapped to one edge still follows the mouse
+        ' along it.
         If Me.Left + (eX - Xs) < ClockDockScale Then
             Me.Left = 0
-        ElseIf Me.Top + (eY - Ys) < ClockDockScale Then
-            Me.Top = 0
         ElseIf Me.Left + (eX - Xs) + Me.Width > Screen.PrimaryScreen.WorkingArea.Width - ClockDockScale Then
             Me.Left = Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left = Me.Left + (eX - Xs)
+        End If
+        If Me.Top + (eY - Ys) < ClockDockScale Then
+            Me.Top = 0
         ElseIf Me.Top + (eY - Ys) + Me.Height > Screen.PrimaryScreen.WorkingArea.Height - ClockDockScale Then
             Me.Top = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left = Me.Left + (eX - Xs)
             Me.Top = Me.Top + (eY - Ys)
         End If
     End Sub

@@ -31,18 +31,20 @@ Public Class Form7
     Public Sub MoveWin(ByVal eX As Integer, ByVal eY As Integer)
         'Movements with positioning to edges of screen
         If FormIsLoading Then Exit Sub
-        ' Only the first matching edge is applied, and on that event the other axis does not move.
-        ' The left edge is checked first.
+        ' Each axis is checked on its own, so a form snapped to one edge still follows the mouse
+        ' along it.
         If Me.Left + (eX - Xs) < ClockDockScale Then
             Me.Left = 0
-        ElseIf Me.Top + (eY - Ys) < ClockDockScale Then
-            Me.Top = 0
         ElseIf Me.Left + (eX - Xs) + Me.Width > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - ClockDockScale Then
             Me.Left = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left = Me.Left + (eX - Xs)
+        End If
+        If Me.Top + (eY - Ys) < ClockDockScale Then
+            Me.Top = 0
         ElseIf Me.Top + (eY - Ys) + Me.Height > System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - ClockDockScale Then
             Me.Top = System.Windows.Forms.Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left = Me.Left + (eX - Xs)
             Me.Top = Me.Top + (eY - Ys)
         End If
     End Sub

@@ -132,14 +132,16 @@ Public Class Form9
         If IsBeingDragged = False Or e.Button <> MouseButtons.Left Then Exit Sub
         If Me.Left + (e.X - Xs) < TrayControlDockScale Then
             Me.Left = 0
-        ElseIf Me.Top + (e.Y - Ys) < TrayControlDockScale Then
-            Me.Top = 0
         ElseIf Me.Left + (e.X - Xs) + Me.Width > Screen.PrimaryScreen.WorkingArea.Width - TrayControlDockScale Then
             Me.Left = Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left = Me.Left + (e.X - Xs)
+        End If
+        If Me.Top + (e.Y - Ys) < TrayControlDockScale Then
+            Me.Top = 0
         ElseIf Me.Top + (e.Y - Ys) + Me.Height > Screen.PrimaryScreen.WorkingArea.Height - TrayControlDockScale Then
             Me.Top = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left = Me.Left + (e.X - Xs)
             Me.Top = Me.Top + (e.Y - Ys)
         End If
     End Sub

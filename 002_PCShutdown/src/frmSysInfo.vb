@@ -774,19 +774,20 @@ NextItem:
     Public Sub MoveWin(ByVal eX As Integer, ByVal eY As Integer)
         If FormIsLoading = True Then Exit Sub
 
-        ' Within ClockDockScale of a working area edge, the form snaps to that edge. Only the
-        ' first matching branch runs, so a snap on one axis leaves the other axis unmoved for that
-        ' mouse event.
+        ' Within ClockDockScale of a working area edge, the form snaps to that edge. Each axis is
+        ' checked on its own, so a snap on one axis still lets the other follow the mouse.
         If Me.Left + (eX - Xs) < ClockDockScale Then
             Me.Left = 0
-        ElseIf Me.Top + (eY - Ys) < ClockDockScale Then
-            Me.Top = 0
         ElseIf Me.Left + (eX - Xs) + Me.Width > Screen.PrimaryScreen.WorkingArea.Width - ClockDockScale Then
             Me.Left = Screen.PrimaryScreen.WorkingArea.Width - Me.Width
+        Else
+            Me.Left += eX - Xs
+        End If
+        If Me.Top + (eY - Ys) < ClockDockScale Then
+            Me.Top = 0
         ElseIf Me.Top + (eY - Ys) + Me.Height > Screen.PrimaryScreen.WorkingArea.Height - ClockDockScale Then
             Me.Top = Screen.PrimaryScreen.WorkingArea.Height - Me.Height
         Else
-            Me.Left += eX - Xs
             Me.Top += eY - Ys
         End If
 

@@ -156,6 +156,9 @@ Public Class UsageClockTests
             Assert.Equal(16, c.Left)
             c.Left = 100 : c.MoveWin(-36, 5)
             Assert.Equal("0", GetSetting("Shutdown_Manager", "Forms_Positions", "Form4_Left_Pos", ""))
+            ' Snapped to the left edge, it still follows the mouse down that edge.
+            Dim top As Integer = c.Top : c.MoveWin(-36, 25)
+            Assert.Equal({0, top + 20}, {c.Left, c.Top})
         Finally
             f.CheckEdit32.Checked = False
         End Try

@@ -125,7 +125,7 @@ Public Class WindowTests
         f.ComboBoxEdit12.SelectedIndex = 4
         Assert.Equal(20, modMain.DockScale)
         drag(-15, 0)
-        Assert.Equal("0 13", saved())
+        Assert.Equal("0 0", saved()) ' 13 is within DockScale of the top as well, so both edges snap
         f.ComboBoxEdit12.SelectedIndex = 3
     End Sub
 
