@@ -563,6 +563,7 @@ Partial Public Class Form1
                 SaveSetting("Shutdown_Manager", "Remote", LCase(strItem), "")
             Next strItem
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Shutdown Scheduler", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
 
         ' The list is rebuilt from the registry, so computers added by hand stay listed next to

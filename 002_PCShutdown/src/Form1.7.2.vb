@@ -196,6 +196,7 @@ Partial Public Class Form1
                 SaveSetting("Shutdown_Manager", "Remote", LCase(strPCName), "")
             Next
         Catch ex As Exception
+            MessageBox.Show(ex.Message, "Shutdown Scheduler", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
         LoadRemoteComps()
         Label36.Visible = False
@@ -208,12 +209,14 @@ Partial Public Class Form1
         Dim dePC As DirectoryServices.DirectoryEntry
         ' The WinNT provider lists the members of the domain or workgroup. Only entries of class
         ' "Computer" are kept.
-        Dim deComputers As New DirectoryServices.DirectoryEntry("WinNT://" & domain)
-        For Each dePC In deComputers.Children
-            If dePC.SchemaClassName = "Computer" Then
-                colPCList.Add(dePC.Name)
-            End If
-        Next
+        Using deComputers As New DirectoryServices.DirectoryEntry("WinNT://" & domain)
+            For Each dePC In deComputers.Children
+                If dePC.SchemaClassName = "Computer" Then
+                    colPCList.Add(dePC.Name)
+                End If
+                dePC.Dispose()
+            Next
+        End Using
 
         ' With no computers found, the empty array from the declaration is returned instead of
         ' Nothing, so callers can loop over it safely.

@@ -69,9 +69,12 @@ Public Class RemotePasswordTests
         f.CheckedListBoxControl1.Items.Clear()
         f.LoadRemoteComps()
         Assert.Equal("pc-a", f.CheckedListBoxControl1.Items(0).ToString)
-        ' Find: the workgroup comes from netapi32 (its stand-in); WinNT:// throws under Mono, the list stays.
+        ' Find: the workgroup comes from netapi32 (its stand-in); WinNT:// throws under Mono, which
+        ' is told in a message, and the list stays.
         Assert.Equal("WORKGROUP", f.TextEdit2.Text)
+        CloseMessage()
         f.SimpleButton18.PerformClick()
+        Assert.NotNull(Said)
         Assert.Equal(1, f.CheckedListBoxControl1.Items.Count)
         For Each b As DevExpress.XtraEditors.SimpleButton In {f.SimpleButton16, f.SimpleButton24}
             f.SimpleButton15.PerformClick()
