@@ -290,7 +290,7 @@ Partial Public Class Form1
                     NTPSyncDone = True
                     ' NTPLastSync records the time of the last attempt, whatever the outcome.
                     NTPLastSync = Format(Now(), "ddd dd MMM yyyy - HH:mm:ss")
-                    ' This method never sets NTPLastSyncStatus. The log reports whatever value it
+                    ' This branch never sets NTPLastSyncStatus. The log reports whatever value it
                     ' holds after the attempt.
                     If Not NTPLastSyncStatus Then
                         SaveLogs("Auto Synchronization Failed")
@@ -300,6 +300,7 @@ Partial Public Class Form1
                     End If
                     LoadLogs()
                 Else
+                    NTPLastSyncStatus = False
                     NTPLastSync = Format(Now(), "ddd dd MMM yyyy - HH:mm:ss")
                     If Not NTPLastSyncStatus Then
                         SaveLogs("Auto Synchronization Failed (No Internet Connection)")

@@ -290,7 +290,7 @@ Partial Public Class Form1
         Try
             If CheckConn.IsConnected() = True Then
                 ' The log lines below read NTPLastSyncStatus as the Daytime call leaves it; this
-                ' handler never sets it.
+                ' branch never sets it.
                 Daytime.SetWindowsClock(Daytime.GetTime)
                 ' NTPLastSync records the time of the attempt in every branch, not only of a
                 ' successful sync.
@@ -299,6 +299,7 @@ Partial Public Class Form1
                 If NTPLastSyncStatus = True Then SaveLogs("Manual Synchronization Successful")
                 LoadLogs()
             Else
+                NTPLastSyncStatus = False
                 NTPLastSync = Format(Now(), "ddd dd MMM yyyy - HH:mm:ss")
                 If NTPLastSyncStatus = False Then SaveLogs("Manual Synchronization Failed (No Internet Connection)")
                 If NTPLastSyncStatus = True Then SaveLogs("Manual Synchronization Successful")
