@@ -338,7 +338,7 @@ Partial Public Class Form1
 
         ' The CheckState is written as its integer value under the program path. This is the form
         ' that Load_Scheduled_Apps and Execute_Scheduled_Apps read back.
-        SaveSetting("Shutdown_Manager", "App_To_Launch", CheckedListBoxControl2.SelectedItem.ToString, CheckedListBoxControl2.Items(CheckedListBoxControl2.SelectedIndex).CheckState)
+        SaveSetting("Shutdown_Manager", "App_To_Launch", CheckedListBoxControl2.Items(e.Index).ToString, CheckedListBoxControl2.Items(e.Index).CheckState)
 
     End Sub
 
