@@ -46,7 +46,7 @@ Partial Public Class Form1
     ''' as they are when the setting is off.
     ''' </summary>
     Public Sub activate_sel_tray_shortcuts()
-        If GetSetting("Shutdown_Manager", "Options", "enablecdtrayselectedshortcuts", False) Then
+        If GetSetting("Shutdown_Manager", "Options", "enablecdtrayselectedshortcuts", True) Then
             Label191.Enabled = T_Control_id_enabled(1)
             Label189.Enabled = T_Control_id_enabled(1)
             Label178.Enabled = T_Control_id_enabled(2)
