@@ -2,6 +2,7 @@ Public Class Form3
     Dim FormIsLoading As Boolean = True
     Dim Xs, Ys As Integer
     Dim IsBeingDragged As Boolean
+    Dim IsClosing As Boolean
     'Begin Forms Dragging module
     Sub DownWin(ByVal eX As Integer, ByVal eY As Integer)
         ' Drag input is ignored until Load finishes.
@@ -71,6 +72,7 @@ Public Class Form3
         ' it.
         AuToHideToTrayLastTime = Now
         If e.KeyCode = Keys.Escape Then
+            IsClosing = True
             Me.Close()
         End If
     End Sub
@@ -96,6 +98,7 @@ Public Class Form3
 
         FormIsLoading = False
 
+        SimpleButton2.CausesValidation = False
         TextEdit8.Text = ""
         TextEdit8.Focus()
         TextEdit8.SelectAll()
@@ -109,6 +112,7 @@ Public Class Form3
     Private Sub SimpleButton2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton2.Click
         ' Cancel always leaves the protected option locked.
         Admin_ProtectionBis_Matches = False
+        IsClosing = True
         Me.Close()
     End Sub
     Private Sub SimpleButton1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SimpleButton1.Click
@@ -132,6 +136,7 @@ Public Class Form3
         Else
             ' Close runs first, and FormClosing disposes this form; the statements after it touch
             ' only Form1 and shared flags, never this form's controls.
+            IsClosing = True
             Me.Close()
             SaveLogs("Settings access granted")
             Form1.LoadLogs()
@@ -148,7 +153,8 @@ Public Class Form3
         If TextEdit8.Text <> "" Then SimpleButton1.Enabled = True
     End Sub
     Private Sub TextEdit8_Validated(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextEdit8.Validated
-        ' Validation, including Enter, also attempts an unlock.
+        ' Validation, including Enter, also attempts an unlock unless the form is closing.
+        If IsClosing = True Then Exit Sub
         UnlockTry()
     End Sub
 End Class

@@ -112,6 +112,8 @@ Public Class Form3
         System.Windows.Forms.Application.DoEvents()
         FormIsLoading = False
 
+        ' Cancel closes without the unlock that leaving the password box would attempt.
+        Me.SimpleButton2.CausesValidation = False
         Me.TextEdit8.Text = ""
         Me.TextEdit8.Focus()
         Me.TextEdit8.SelectAll()
