@@ -18,18 +18,19 @@ Public Class Form4
     ''' The last random pick. It starts at 0, so the first random pick is always accepted.
     ''' </summary>
     Dim OldPicMemory As Integer = 0
+    Dim CustomPic As Image = Nothing
     Public Sub IniPicture(ByVal SelectedPic As Integer)
 
         Dim ranges As Integer = 1 : Dim rangee As Integer = MaxPicsAmount : Dim pic As Integer = 0
 
         If SelectedPic = 0 Then
 TryAgain:
-            ' Rnd is always below 1, so this yields 1 to MaxPicsAmount - 1. MaxPicsAmount itself
-            ' is never drawn at random, but 1 (the custom picture) can be.
-            pic = Int(((rangee) - ranges) * Rnd() + ranges)
+            ' Rnd is always below 1, so this yields 1 to MaxPicsAmount. Both MaxPicsAmount and
+            ' 1 (the custom picture) can be drawn.
+            pic = Int(((rangee) - ranges + 1) * Rnd() + ranges)
             SelectedPic = pic
             ' Repeats until the pick differs from the previous random one. This needs at least two
-            ' candidates, so MaxPicsAmount must be 3 or more, or the loop cannot end once
+            ' candidates, so MaxPicsAmount must be 2 or more, or the loop cannot end once
             ' OldPicMemory is 1.
             If SelectedPic = OldPicMemory Then GoTo TryAgain
             OldPicMemory = SelectedPic
@@ -47,6 +48,7 @@ TryAgain:
         Try
             PictureEdit2.Image = Nothing
             SimpleButton7.Image = Nothing
+            If CustomPic IsNot Nothing Then CustomPic.Dispose() : CustomPic = Nothing
         Catch ex As Exception
         End Try
 
@@ -55,8 +57,11 @@ TryAgain:
                 Case 0 'random
                 Case 1 'custom pic (displayed from settings.ini file)
                     Try
-                        If DisplayExtClockPicBorder = False Then PictureEdit2.Image = Image.FromFile(GetSetting("Shutdown_Manager", "Options", "DisplayExtClockCustomPic", ""))
-                        If DisplayExtClockPicBorder = True Then SimpleButton7.Image = Image.FromFile(GetSetting("Shutdown_Manager", "Options", "DisplayExtClockCustomPic", ""))
+                        Using img As Image = Image.FromFile(GetSetting("Shutdown_Manager", "Options", "DisplayExtClockCustomPic", ""))
+                            CustomPic = New Bitmap(img)
+                        End Using
+                        If DisplayExtClockPicBorder = False Then PictureEdit2.Image = CustomPic
+                        If DisplayExtClockPicBorder = True Then SimpleButton7.Image = CustomPic
                     Catch ex As Exception
                         If DisplayExtClockPicBorder = False Then PictureEdit2.Image = ImageCollection1.Images(0)
                         If DisplayExtClockPicBorder = True Then SimpleButton7.Image = ImageCollection4.Images(0)
