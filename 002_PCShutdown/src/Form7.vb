@@ -125,22 +125,23 @@ Public Class Form7
         ChangingPic = False
 
         Try
-            Dim TargetHandle As IntPtr
+            Dim TargetHandle As IntPtr = GetForegroundWindow()
             Dim Handle As IntPtr = Me.Handle
 
             ' This runs on every animation tick, so the window is pulled back to the foreground
             ' whenever it loses focus.
             If Not (Handle.Equals(IntPtr.Zero) OrElse Handle.Equals(GetForegroundWindow)) Then
                 Dim tAttach As Integer = GetWindowThreadProcessId(TargetHandle, IntPtr.Zero)
+                Dim tSelf As Integer = GetWindowThreadProcessId(Handle, IntPtr.Zero)
 
                 ' Attach.
-                AttachThreadInput(tAttach, 0, True)
+                AttachThreadInput(tAttach, tSelf, True)
 
                 ' SetForegroundWindow
                 SetForegroundWindow(Handle)
 
                 ' Detach.
-                AttachThreadInput(tAttach, 0, False)
+                AttachThreadInput(tAttach, tSelf, False)
 
             End If
         Catch ex As Exception
