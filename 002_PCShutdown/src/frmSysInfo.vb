@@ -537,7 +537,7 @@ Public Class frmSysInfo
                 ' Rows are updated in place rather than cleared and refilled. Several processes
                 ' with the same name share the first matching row, so that row ends up showing the
                 ' working set of the last one enumerated.
-                TempIndexNb = ListBoxControl1.FindString(MyProcess.ProcessName)  'If process name already exists in listbox, stores it's index value. If do not exists = -1.
+                TempIndexNb = ListBoxControl1.FindString(MyProcess.ProcessName & " (")  'If process name already exists in listbox, stores it's index value. If do not exists = -1.
 
 
             If DispInMB = True Then
@@ -596,11 +596,11 @@ Public Class frmSysInfo
 CheckItems:
         For tmpi1 = 0 To (ListBoxControl1.Items.Count - 1)
             tmpi2 = 0
-            For tmpi2 = 1 To (Temp3 - 1)
+            For tmpi2 = 1 To Temp3
                 Try
-                    ' Prefix match on the row text, since rows read "name (size)". A match jumps
-                    ' to NextItem and keeps the row.
-                    If Mid(CStr(ListBoxControl1.Items(tmpi1)), 1, Len(Me.PrcName(tmpi2))) = Me.PrcName(tmpi2) Then GoTo NextItem ' Checks if process name from listbox exists in the array. If so, nothing to do
+                    ' Prefix match on the row text up to " (", since rows read "name (size)". A
+                    ' match jumps to NextItem and keeps the row.
+                    If Mid(CStr(ListBoxControl1.Items(tmpi1)), 1, Len(Me.PrcName(tmpi2)) + 2) = Me.PrcName(tmpi2) & " (" Then GoTo NextItem ' Checks if process name from listbox exists in the array. If so, nothing to do
                 Catch ex As Exception
                     GoTo NextItem
                 End Try
