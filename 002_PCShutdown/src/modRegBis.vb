@@ -73,7 +73,11 @@ Module modRegBis
 		
 		If InStr(strKey, "\") > 0 Then
 			fnGetSubKey = regKey.OpenSubKey(Left(strKey, InStr(strKey, "\") - 1))
-			fnGetSubKey = fnGetSubKey(fnGetSubKey, Mid(strKey, InStr(strKey, "\") + 1))
+			If fnGetSubKey IsNot Nothing Then
+				Dim parentKey As Microsoft.Win32.RegistryKey = fnGetSubKey
+				fnGetSubKey = fnGetSubKey(parentKey, Mid(strKey, InStr(strKey, "\") + 1))
+				parentKey.Close()
+			End If
 		Else
 			fnGetSubKey = regKey.OpenSubKey(strKey)
 		End If
@@ -89,13 +93,18 @@ Module modRegBis
 		If InStr(strKey, "\") > 0 Then
 			If fnSubKeyExist(regKey, Left(strKey, InStr(strKey, "\") - 1)) Then
 				fnGetAddSubKey = regKey.OpenSubKey(Left(strKey, InStr(strKey, "\") - 1), True)
-				fnGetAddSubKey = fnGetAddSubKey(fnGetAddSubKey, Mid(strKey, InStr(strKey, "\") + 1))
+				Dim openedKey As Microsoft.Win32.RegistryKey = fnGetAddSubKey
+				fnGetAddSubKey = fnGetAddSubKey(openedKey, Mid(strKey, InStr(strKey, "\") + 1))
+				openedKey.Close()
 			Else
 				fnGetAddSubKey = regKey.CreateSubKey(Left(strKey, InStr(strKey, "\") - 1))
-				fnGetAddSubKey = fnGetAddSubKey(fnGetAddSubKey, Mid(strKey, InStr(strKey, "\") + 1))
+				Dim createdKey As Microsoft.Win32.RegistryKey = fnGetAddSubKey
+				fnGetAddSubKey = fnGetAddSubKey(createdKey, Mid(strKey, InStr(strKey, "\") + 1))
+				createdKey.Close()
 			End If
 		Else
 			fnGetAddSubKey = regKey.OpenSubKey(strKey)
+			If fnGetAddSubKey IsNot Nothing Then fnGetAddSubKey.Close()
 			If fnSubKeyExist(regKey, strKey) Then
 				fnGetAddSubKey = regKey.OpenSubKey(strKey, True)
 			Else
