@@ -41,7 +41,7 @@ Module modUpdt
         For ia = 1 To PntCount + 1
             If InStr(tmpB, ".") <> 0 Then
                 p_tmpa = Mid(tmpB, 1, InStr(tmpB, ".") - 1)
-                p_tmpb = Mid(tmpC, 1, InStr(tmpC, ".") - 1)
+                p_tmpb = Split(tmpC, ".")(0)
             Else
                 p_tmpa = CInt(tmpB)
                 p_tmpb = CInt(tmpC)

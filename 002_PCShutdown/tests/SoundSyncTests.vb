@@ -205,6 +205,7 @@ Public Class SoundSyncTests
         Dim newer As String = V(0) & "." & V(1) + 91 & ".0" ' parts compare as numbers
         Assert.Equal("new", ChckUpdt(True, newer))
         Assert.Equal(newer, UpdateVersionFound)
+        Assert.Equal("new", ChckUpdt(True, V(0) & "." & V(1) + 1)) ' fewer parts than this version
         Assert.Equal("uptodate", ChckUpdt(True, V(0) - 1 & ".99.99"))
         Assert.Equal("", UpdateVersionFound)
         Assert.Equal("na", ChckUpdt(True, ""))
