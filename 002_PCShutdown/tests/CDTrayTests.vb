@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports DevExpress.XtraEditors
 Imports PC_Shutdown.My
 
-' CD trays (P32) and hotkey groups (P33); the kernel32 stand-in records each tray command.
+' CD trays and hotkey groups; the kernel32 stand-in records each tray command.
 Public Class CDTrayTests
     Implements IDisposable
     Private ReadOnly f As Form1 = MainForm()

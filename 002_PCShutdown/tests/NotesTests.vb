@@ -1,6 +1,6 @@
 Imports PC_Shutdown.My
 
-' Shared notes (P31) through Form1 as the program opens it; a folder of this machine is the share.
+' Shared notes through Form1 as the program opens it; a folder of this machine is the share.
 Public Class NotesTests
     Implements IClassFixture(Of AllRead)
     Const O As String = "Shutdown_Manager", N As String = "Shutdown_Manager_Notes_Data"

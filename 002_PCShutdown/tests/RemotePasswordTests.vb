@@ -1,7 +1,7 @@
 Imports System.Linq
 Imports System.Reflection
 
-' Remote actions and the messenger service (P12-P13), password protection and Form3 (P26).
+' Remote actions and the messenger service, password protection and Form3.
 Public Class RemotePasswordTests
     Private Shared Function Page(ByVal p As Integer) As Form1
         Dim f As Form1 = MainForm()

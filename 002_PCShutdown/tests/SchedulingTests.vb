@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports DevExpress.XtraEditors
 
-' Scheduling and power actions (P1-P8) through Form1, ending in the stand-ins' record.
+' Scheduling and power actions through Form1, ending in the stand-ins' record.
 Public Class SchedulingTests
     Const S As String = "Shutdown_Manager"
     Private Shared Seen As String

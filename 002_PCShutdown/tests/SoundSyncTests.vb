@@ -1,7 +1,7 @@
 Imports System.Linq
 Imports PC_Shutdown.My
 
-' Sound, volume, programs (P9-P11), clock sync, updates, news (P14-P16) through Form1.
+' Sound, volume, programs, clock sync, updates, news through Form1.
 Public Class SoundSyncTests
     Const S As String = "Shutdown_Manager"
 

@@ -1,6 +1,6 @@
 Imports PC_Shutdown.My
 
-' The program's start (P0) and the logs that every job writes (P17), through Form1 as the program opens it.
+' The program's start and the logs that every job writes, through Form1 as the program opens it.
 Public Module Started
     ''' <summary>Form1 as the program makes it (its default instance), loaded and shown once.</summary>
     Public Function MainForm() As Form1

@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports PC_Shutdown.My
 
-' System usage, CPU temperature, RAM control (P27-P29) and the desktop clock Form4 (P30).
+' System usage, CPU temperature, RAM control and the desktop clock Form4.
 Public Class UsageClockTests
     Private Shared Sub Raise(c As Control, Optional e As EventArgs = Nothing, Optional name As String = "OnClick")
         e = If(e, EventArgs.Empty)

@@ -4,7 +4,7 @@ Imports System.Reflection
 Imports DevExpress.XtraEditors
 Imports Microsoft.Win32
 
-' Logs, memo, window, tray, pages and the small windows (P17-P25), through Form1 as the program
+' Logs, memo, window, tray, pages and the small windows, through Form1 as the program
 ' opens it. Keys and mouse clicks are raised through the controls' own On... methods.
 Public Class WindowTests
     Const S As String = "Shutdown_Manager"
