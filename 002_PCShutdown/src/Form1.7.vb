@@ -270,9 +270,9 @@ Partial Public Class Form1
         Dim winHDL As IntPtr
         If T_Off_Monitor_Allowed_Cancel = False Then
             winHDL = Me.Handle
-            ' 274 is WM_SYSCOMMAND. With SC_MONITORPOWER, 2 turns the display off, 1 puts it in
+            ' With WM_SYSCOMMAND and SC_MONITORPOWER, 2 turns the display off, 1 puts it in
             ' low power and -1 turns it back on.
-            SendMessage(winHDL.ToInt32, 274, SC_MONITORPOWER, 2)
+            SendMessage(winHDL.ToInt32, WM_SYSCOMMAND, SC_MONITORPOWER, 2)
         End If
         If T_Off_Monitor_Allowed_Cancel = False Then
             If CBool(GetSetting("Shutdown_Manager", "Options", "autocloseat_", CStr(True))) Then
@@ -285,14 +285,14 @@ Partial Public Class Form1
         ' because it can change while remoteclosetrays pumps messages.
         If T_Off_Monitor_Allowed_Cancel = False Then
             winHDL = Me.Handle
-            SendMessage(winHDL.ToInt32, 274, SC_MONITORPOWER, 2)
+            SendMessage(winHDL.ToInt32, WM_SYSCOMMAND, SC_MONITORPOWER, 2)
         End If
 
 
     End Sub
 
     Sub StandBy()
-        SendMessage(Me.Handle.ToInt32, 274, SC_MONITORPOWER, 1)
+        SendMessage(Me.Handle.ToInt32, WM_SYSCOMMAND, SC_MONITORPOWER, 1)
 
     End Sub
 
@@ -330,7 +330,7 @@ Partial Public Class Form1
         ElseIf Not (CBool(GetSetting("Shutdown_Manager", "Options", "Delay_Turnoff_Monitor", CStr(True)))) Then
             Dim winHDL As IntPtr
             winHDL = Me.Handle
-            SendMessage(winHDL.ToInt32, 274, SC_MONITORPOWER, 2)
+            SendMessage(winHDL.ToInt32, WM_SYSCOMMAND, SC_MONITORPOWER, 2)
         End If
 
         If (CBool(GetSetting("Shutdown_Manager", "Options", "SystrayIconMenu", CStr(True)))) Then
@@ -347,7 +347,7 @@ Partial Public Class Form1
     End Sub
     Sub TurnOn()
 
-        SendMessage(Me.Handle.ToInt32, 274, SC_MONITORPOWER, -1)
+        SendMessage(Me.Handle.ToInt32, WM_SYSCOMMAND, SC_MONITORPOWER, -1)
 
     End Sub
 
