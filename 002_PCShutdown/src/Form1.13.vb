@@ -581,17 +581,17 @@ Partial Public Class Form1
         Dim DomComps As New System.Collections.Specialized.StringCollection()
         ' Bind to the given domain or workgroup
         Using objDomain As New System.DirectoryServices.DirectoryEntry("WinNT://" & domain)
-        Dim child As System.DirectoryServices.DirectoryEntry
-        For Each child In objDomain.Children
-            Try
-            ' The WinNT container also holds users and groups; only Computer entries are kept.
-            If child.SchemaClassName = "Computer" Then
-                DomComps.Add(child.Name)
-            End If
-            Finally
-                child.Dispose()
-            End Try
-        Next
+            Dim child As System.DirectoryServices.DirectoryEntry
+            For Each child In objDomain.Children
+                Try
+                    ' The WinNT container also holds users and groups; only Computer entries are kept.
+                    If child.SchemaClassName = "Computer" Then
+                        DomComps.Add(child.Name)
+                    End If
+                Finally
+                    child.Dispose()
+                End Try
+            Next
         End Using
 
         If DomComps.Count > 0 Then

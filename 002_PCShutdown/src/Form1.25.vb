@@ -149,62 +149,62 @@ Partial Public Class Form1
             ' With no machine name the controller targets the local machine; reading Status throws
             ' if no "Messenger" service exists, which the Catch shows as unavailable.
             Using srv As New System.ServiceProcess.ServiceController()
-            srv.ServiceName = "Messenger"
-            Label129.Text = srv.Status ' display the status
-            ' A paused service is offered Start, not Continue; pending states disable the button
-            ' until a later check sees a settled state.
-            Select Case srv.Status
-                Case ServiceControllerStatus.Stopped 'STOPPED
-                    SimpleButton72.Enabled = True
-                    ' This caption is read back by SimpleButton72_Click; keep it identical to the
-                    ' Case string there.
-                    SimpleButton72.Text = "Start Messenger Service"
-                    PanelControl43.Appearance.BackColor2 = Color.DimGray
-                    PanelControl43.Appearance.BackColor = Color.Red
-                    Label129.Text = "Messenger service is stopped"
-                Case ServiceControllerStatus.Running 'RUNNING
-                    SimpleButton72.Enabled = True
-                    SimpleButton72.Text = "Stop Messenger Service"
-                    PanelControl43.Appearance.BackColor2 = Color.Black
-                    PanelControl43.Appearance.BackColor = Color.Lime
-                    Label129.Text = "Messenger service is running"
-                Case ServiceControllerStatus.Paused 'PAUSED
-                    SimpleButton72.Enabled = True
-                    SimpleButton72.Text = "Start Messenger Service"
-                    PanelControl43.Appearance.BackColor2 = Color.Black
-                    PanelControl43.Appearance.BackColor = Color.Red
-                    Label129.Text = "Messenger service is paused"
-                Case ServiceControllerStatus.PausePending 'PAUSING
-                    SimpleButton72.Enabled = False
-                    SimpleButton72.Text = "..."
-                    PanelControl43.Appearance.BackColor2 = Color.Black
-                    PanelControl43.Appearance.BackColor = Color.Orange
-                    Label129.Text = "Messenger service is pausing..."
-                Case ServiceControllerStatus.StartPending 'START_PENDING
-                    SimpleButton72.Enabled = False
-                    SimpleButton72.Text = "..."
-                    PanelControl43.Appearance.BackColor2 = Color.Black
-                    PanelControl43.Appearance.BackColor = Color.Cyan
-                    Label129.Text = "Messenger service is starting..."
-                Case ServiceControllerStatus.StopPending 'STOP_PENDING
-                    SimpleButton72.Enabled = False
-                    SimpleButton72.Text = "..."
-                    PanelControl43.Appearance.BackColor2 = Color.DimGray
-                    PanelControl43.Appearance.BackColor = Color.DarkOrange
-                    Label129.Text = "Messenger service is stopping..."
-                Case ServiceControllerStatus.ContinuePending 'CONTINUE_PENDING
-                    SimpleButton72.Enabled = False
-                    SimpleButton72.Text = "..."
-                    PanelControl43.Appearance.BackColor2 = Color.Black
-                    PanelControl43.Appearance.BackColor = Color.YellowGreen
-                    Label129.Text = "Messenger service is continuing..."
-                Case Else
-                    SimpleButton72.Enabled = False
-                    SimpleButton72.Text = "..."
-                    Label129.Text = "Messenger Status Unknown"
-                    PanelControl43.Appearance.BackColor = Color.Transparent
-                    PanelControl43.Appearance.BackColor2 = Color.Black
-            End Select
+                srv.ServiceName = "Messenger"
+                Label129.Text = srv.Status ' display the status
+                ' A paused service is offered Start, not Continue; pending states disable the button
+                ' until a later check sees a settled state.
+                Select Case srv.Status
+                    Case ServiceControllerStatus.Stopped 'STOPPED
+                        SimpleButton72.Enabled = True
+                        ' This caption is read back by SimpleButton72_Click; keep it identical to the
+                        ' Case string there.
+                        SimpleButton72.Text = "Start Messenger Service"
+                        PanelControl43.Appearance.BackColor2 = Color.DimGray
+                        PanelControl43.Appearance.BackColor = Color.Red
+                        Label129.Text = "Messenger service is stopped"
+                    Case ServiceControllerStatus.Running 'RUNNING
+                        SimpleButton72.Enabled = True
+                        SimpleButton72.Text = "Stop Messenger Service"
+                        PanelControl43.Appearance.BackColor2 = Color.Black
+                        PanelControl43.Appearance.BackColor = Color.Lime
+                        Label129.Text = "Messenger service is running"
+                    Case ServiceControllerStatus.Paused 'PAUSED
+                        SimpleButton72.Enabled = True
+                        SimpleButton72.Text = "Start Messenger Service"
+                        PanelControl43.Appearance.BackColor2 = Color.Black
+                        PanelControl43.Appearance.BackColor = Color.Red
+                        Label129.Text = "Messenger service is paused"
+                    Case ServiceControllerStatus.PausePending 'PAUSING
+                        SimpleButton72.Enabled = False
+                        SimpleButton72.Text = "..."
+                        PanelControl43.Appearance.BackColor2 = Color.Black
+                        PanelControl43.Appearance.BackColor = Color.Orange
+                        Label129.Text = "Messenger service is pausing..."
+                    Case ServiceControllerStatus.StartPending 'START_PENDING
+                        SimpleButton72.Enabled = False
+                        SimpleButton72.Text = "..."
+                        PanelControl43.Appearance.BackColor2 = Color.Black
+                        PanelControl43.Appearance.BackColor = Color.Cyan
+                        Label129.Text = "Messenger service is starting..."
+                    Case ServiceControllerStatus.StopPending 'STOP_PENDING
+                        SimpleButton72.Enabled = False
+                        SimpleButton72.Text = "..."
+                        PanelControl43.Appearance.BackColor2 = Color.DimGray
+                        PanelControl43.Appearance.BackColor = Color.DarkOrange
+                        Label129.Text = "Messenger service is stopping..."
+                    Case ServiceControllerStatus.ContinuePending 'CONTINUE_PENDING
+                        SimpleButton72.Enabled = False
+                        SimpleButton72.Text = "..."
+                        PanelControl43.Appearance.BackColor2 = Color.Black
+                        PanelControl43.Appearance.BackColor = Color.YellowGreen
+                        Label129.Text = "Messenger service is continuing..."
+                    Case Else
+                        SimpleButton72.Enabled = False
+                        SimpleButton72.Text = "..."
+                        Label129.Text = "Messenger Status Unknown"
+                        PanelControl43.Appearance.BackColor = Color.Transparent
+                        PanelControl43.Appearance.BackColor2 = Color.Black
+                End Select
             End Using
         Catch ex As Exception
             SimpleButton72.Enabled = False
